@@ -227,7 +227,7 @@ Partial Public Class mFrmMT2_SYOHN_SELECT			'フォームを定義
     Const C_CSV_HEADER = "商品マスター(SYOHN)" & vbCrLf
 
     ' The header is the only write that passes False. Its text already ends with a line break.
-    If gobjCommDB.pfcCSV_Write_Item(gstrPGMID, False, C_CSV_HEADER) Then
+    If gobjCommDB.pfcCSV_Write_Item(mstrPGMID, False, C_CSV_HEADER) Then
       'タイトル行書込処理
       blnRetCode = fncCSV_Write_Title()
       If blnRetCode = True Then
@@ -249,7 +249,7 @@ Partial Public Class mFrmMT2_SYOHN_SELECT			'フォームを定義
     ' mDBTable.
     Const C_CSV_TITLE As String = _
       " CD,NM,KANA,GRUP,BKUBN1,BKUBN2,ZKUBN,MKUBN,GENKARITU,IKUBN,SYOKA,ISIIRE,KRRKI,KYKF,PBAISU,URITAX,SIRTAX,TAXNO,NBRITU,NBSDATE,NBEDATE,NKUBN1,NKUBN2,ZONE"
-    If gobjCommDB.pfcCSV_Write_Item(gstrPGMID, True, C_CSV_TITLE) Then
+    If gobjCommDB.pfcCSV_Write_Item(mstrPGMID, True, C_CSV_TITLE) Then
       fncCSV_Write_Title = True
     Else
 
@@ -289,7 +289,7 @@ Partial Public Class mFrmMT2_SYOHN_SELECT			'フォームを定義
         ' example, 1 and "A" give "1,A,". A DBNull value gives an empty field.
         strCSVLine &= row(inti).ToString & ","
       Next inti
-      If gobjCommDB.pfcCSV_Write_Item(gstrPGMID, True, strCSVLine) Then
+      If gobjCommDB.pfcCSV_Write_Item(mstrPGMID, True, strCSVLine) Then
       Else
         '// メッセージをセット
         gobjCommDB.FncGET_MSG(20, 0)

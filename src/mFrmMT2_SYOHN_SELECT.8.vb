@@ -460,9 +460,9 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
                 Me.dgvBody.Columns("TEIKA").Width = 60
             End If
 
-            ' In single-select mode the SEL check column is hidden by zero width.
+            ' In single-select mode the SEL check column is hidden.
             If Me.mblnMultiSelect = False Then
-                Me.dgvBody.Columns("SEL").Width = 0
+                Me.dgvBody.Columns("SEL").Visible = False
                 Me.dgvBody.Columns("BUMON").Width = 60
                 Me.dgvBody.Columns("CLASSE").Width = 60
                 Me.dgvBody.Columns("URITAX").Width = 48

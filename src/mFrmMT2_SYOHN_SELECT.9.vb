@@ -114,7 +114,7 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
             dr = cmd.ExecuteReader()
             If dr.Read() Then intCount = CInt(dr(0))
         Catch ex As Exception
-            gobjCommDB.psbログ出力ERR(gstrPGMID, strSQL, Nothing)
+            gobjCommDB.psbログ出力ERR(mstrPGMID, strSQL, Nothing)
             intCount = -1
         End Try
 

@@ -220,7 +220,7 @@ Partial Class mFrmMT2_SYOHN_SELECT
         DataGridViewCellStyle8.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.SyohnNm.DefaultCellStyle = DataGridViewCellStyle8
         Me.SyohnNm.HeaderText = "商品名称*"
-        Me.SyohnNm.Name = "SyohnNm"
+        Me.SyohnNm.Name = "SYOHNNM"
         Me.SyohnNm.ReadOnly = True
         Me.SyohnNm.Resizable = System.Windows.Forms.DataGridViewTriState.[True]
         Me.SyohnNm.Width = 132
@@ -261,7 +261,7 @@ Partial Class mFrmMT2_SYOHN_SELECT
         DataGridViewCellStyle11.NullValue = Nothing
         Me.Bumon.DefaultCellStyle = DataGridViewCellStyle11
         Me.Bumon.HeaderText = "部門"
-        Me.Bumon.Name = "Bumon"
+        Me.Bumon.Name = "BUMON"
         Me.Bumon.ReadOnly = True
         Me.Bumon.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
         Me.Bumon.Visible = False
@@ -275,7 +275,7 @@ Partial Class mFrmMT2_SYOHN_SELECT
         DataGridViewCellStyle12.Format = "#0"
         Me.Classe.DefaultCellStyle = DataGridViewCellStyle12
         Me.Classe.HeaderText = "ｸﾗｽ"
-        Me.Classe.Name = "Classe"
+        Me.Classe.Name = "CLASSE"
         Me.Classe.ReadOnly = True
         Me.Classe.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
         Me.Classe.Visible = False
@@ -300,7 +300,7 @@ Partial Class mFrmMT2_SYOHN_SELECT
         DataGridViewCellStyle31.NullValue = Nothing
         Me.Dkin.DefaultCellStyle = DataGridViewCellStyle31
         Me.Dkin.HeaderText = "原単価"
-        Me.Dkin.Name = "Dkin"
+        Me.Dkin.Name = "DKIN"
         Me.Dkin.ReadOnly = True
         Me.Dkin.Width = 65
         '
