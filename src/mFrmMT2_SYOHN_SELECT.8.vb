@@ -398,7 +398,7 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
 
         For i = 0 To Me.dgvBody.RowCount - 1
             ' This clears the SEL check on every row, whether selected or not.
-            Me.dgvBody.Rows(i).Cells("SEL").Value = 0
+            Me.dgvBody.Rows(i).Cells("SEL").Value = False
         Next
         Exit Sub
     End Sub
@@ -412,7 +412,7 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
 
         For i = 0 To Me.dgvBody.RowCount - 1
             ' This sets the SEL check on every row.
-            Me.dgvBody.Rows(i).Cells("SEL").Value = 1
+            Me.dgvBody.Rows(i).Cells("SEL").Value = True
         Next
         Exit Sub
     End Sub

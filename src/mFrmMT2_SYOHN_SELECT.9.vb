@@ -22,7 +22,7 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
             For intRow = 0 To intRowCount - 1
                 ReDim Preserve mudtOutSYOHN(intCnt)
                 With mudtOutSYOHN(intCnt)
-                    If CInt(dgvBody.Rows(intRow).Cells("SEL").Value) = 1 Then
+                    If CBool(dgvBody.Rows(intRow).Cells("SEL").Value) Then
                         .lngCD = CLng(dgvBody.Rows(intRow).Cells("CD").Value)
                         .strSYOHNNM = CStr(dgvBody.Rows(intRow).Cells("SYOHNNM").Value)
                         .intBUMON = CInt(dgvBody.Rows(intRow).Cells("BUMON").Value)

@@ -58,6 +58,20 @@ Namespace frmMASTER_GET
             AddHandler dgvList.CellDoubleClick, Sub(sender, e) subPick()
         End Sub
 
+        ''' <summary>
+        ''' Shows the list modally over the form that calls it, then gives the focus back to the
+        ''' control that had it, at once, as Windows does; Mono reactivates the owner only later.
+        ''' </summary>
+        Public Shadows Function ShowDialog() As DialogResult
+            Dim frmCaller As Form = Nothing
+            For Each frm As Form In Application.OpenForms
+                If frm IsNot Me Then frmCaller = frm
+            Next
+            Dim result As DialogResult = MyBase.ShowDialog(frmCaller)
+            If frmCaller IsNot Nothing AndAlso frmCaller.ActiveControl IsNot Nothing Then frmCaller.ActiveControl.Focus()
+            Return result
+        End Function
+
         ' The same instance is shown for every lookup, so the list is read each time it appears.
         Protected Overrides Sub OnVisibleChanged(ByVal e As EventArgs)
             MyBase.OnVisibleChanged(e)
