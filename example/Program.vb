@@ -10,6 +10,7 @@ Imports frmMT2_SYOHN_SELECT
 Module Program
 
     Function Main(ByVal args As String()) As Integer
+        Console.OutputEncoding = New Text.UTF8Encoding(False)
         Dim frm As New mFrmMT2_SYOHN_SELECT
         frm.mblnMultiSelect = args.Contains("--multi")
         frm.mbln初期表示 = args.Contains("--initial")
