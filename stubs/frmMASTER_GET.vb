@@ -59,6 +59,16 @@ Namespace frmMASTER_GET
         End Sub
 
         ''' <summary>
+        ''' The assembly's version, as Windows reports it; Mono's looks for an AssemblyVersion
+        ''' attribute that the compiler does not emit, and says 1.0.0.0.
+        ''' </summary>
+        Public Shadows ReadOnly Property ProductVersion As String
+            Get
+                Return GetType(mFrmMASTER_GET).Assembly.GetName().Version.ToString()
+            End Get
+        End Property
+
+        ''' <summary>
         ''' Shows the list modally over the form that calls it, then gives the focus back to the
         ''' control that had it, at once, as Windows does; Mono reactivates the owner only later.
         ''' </summary>
