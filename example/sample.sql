@@ -1,18 +1,19 @@
--- A few sample rows of company 1 for the example (bash example/run.sh loads them into MATE).
+-- A few sample rows of company 1 for the example; bash example/run.sh loads them into MATE
+-- (again each time: REPLACE keeps them as they are here).
 SET NAMES utf8mb4;
-INSERT INTO TENPO VALUES (1, 1, '本店'), (1, 2, '駅前店');
-INSERT INTO BUNRUI VALUES (1, 1, '衣料'), (1, 2, '雑貨');
-INSERT INTO BUMON VALUES (1, 10, '紳士服', 0, 0, 1), (1, 20, '婦人服', 0, 0, 1), (1, 30, '雑貨', 1, 1, 2);
-INSERT INTO MAKER VALUES (1, 100, 'アルファ'), (1, 200, 'ベータ');
-INSERT INTO CLASS VALUES (1, 1, 'シャツ'), (1, 2, 'パンツ'), (1, 3, '小物');
-INSERT INTO SIIRE VALUES (1, 1001, '東京商事'), (1, 1002, '大阪物産');
-INSERT INTO SNAME VALUES
+REPLACE INTO TENPO VALUES (1, 1, '本店'), (1, 2, '駅前店');
+REPLACE INTO BUNRUI VALUES (1, 1, '衣料'), (1, 2, '雑貨');
+REPLACE INTO BUMON VALUES (1, 10, '紳士服', 0, 0, 1), (1, 20, '婦人服', 0, 0, 1), (1, 30, '雑貨', 1, 1, 2);
+REPLACE INTO MAKER VALUES (1, 100, 'アルファ'), (1, 200, 'ベータ');
+REPLACE INTO CLASS VALUES (1, 1, 'シャツ'), (1, 2, 'パンツ'), (1, 3, '小物');
+REPLACE INTO SIIRE VALUES (1, 1001, '東京商事'), (1, 1002, '大阪物産');
+REPLACE INTO SNAME VALUES
   (1, 8, 1, '白', 0), (1, 8, 2, '黒', 0), (1, 8, 3, '紺', 0),
   (1, 6, 1, 'S', 0), (1, 6, 2, 'M', 0), (1, 6, 3, 'L', 0),
   (1, 999, 26, '初期検索', 1), (1, 999, 101, '店舗 名称順', 1);
 -- KAISYA, TENPO, CD, NM, BUMON, MAKER, CLASS, HINBAN, COLONO, SIZENO,
 -- DKIN, DKINS, UKIN, UKINS, TEIKA, URITAX, SIRTAX, MIX, SETDATE, REPOT, DELDATE, SIIRE
-INSERT INTO SYOHN VALUES
+REPLACE INTO SYOHN VALUES
   (1, 0, 4900001000011, 'オックスフォードシャツ', 10, 100, 1, 'A-100', 1, 1, 1800, 1980, 3600, 3960, 3960, 0, 0, 0, 20240401, 1, 0, 1001),
   (1, 0, 4900001000028, 'オックスフォードシャツ', 10, 100, 1, 'A-100', 1, 2, 1800, 1980, 3600, 3960, 3960, 0, 0, 0, 20240401, 1, 0, 1001),
   (1, 0, 4900001000035, 'オックスフォードシャツ', 10, 100, 1, 'A-100', 2, 2, 1800, 1980, 3600, 3960, 3960, 0, 0, 0, 20240401, 1, 0, 1001),
