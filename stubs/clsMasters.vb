@@ -5,11 +5,10 @@ Imports System.Data.OracleClient
 
 Namespace clsCommDB
 
-    ''' <summary>What the master classes share: connection, log object, company, and the reads.</summary>
+    ''' <summary>What the master classes share: the connection, the log object and their reads.</summary>
     Public MustInherit Class mclsMaster
         Public mcnnMate As OracleConnection
         Public mobjcommDB As mclsCommDB
-        Public mintKAISYA As Integer
 
         ''' <summary>Runs strSQL with the parameters given as name, value, name, value …; Nothing after an error.</summary>
         Protected Function fncSelect(ByVal strSQL As String, ByVal ParamArray objParams() As Object) As OracleDataReader
@@ -24,25 +23,37 @@ Namespace clsCommDB
                 Return Nothing
             End Try
         End Function
+    End Class
 
-        ''' <summary>The row of strTable keyed by company and code, read; Nothing when there is none.</summary>
-        Protected Function fncRow_Get(ByVal strTable As String, ByVal strColumns As String, ByVal intKaisya As Integer, ByVal lngCD As Long) As OracleDataReader
-            Dim dr As OracleDataReader = fncSelect("SELECT " & strColumns & " FROM " & strTable & " WHERE KAISYA = :KAISYA AND CD = :CD", "KAISYA", intKaisya, "CD", lngCD)
+    ''' <summary>A master of codes and names, with its list for the drop-downs.</summary>
+    Public MustInherit Class mclsCodeMaster
+        Inherits mclsMaster
+
+        Public mintKAISYA As Integer
+        Protected ReadOnly mstrTable As String
+
+        Protected Sub New(ByVal strTable As String)
+            mstrTable = strTable
+        End Sub
+
+        ''' <summary>The row keyed by company and code, read; Nothing when there is none.</summary>
+        Protected Function fncRow_Get(ByVal strColumns As String, ByVal intKaisya As Integer, ByVal lngCD As Long) As OracleDataReader
+            Dim dr As OracleDataReader = fncSelect("SELECT " & strColumns & " FROM " & mstrTable & " WHERE KAISYA = :KAISYA AND CD = :CD", "KAISYA", intKaisya, "CD", lngCD)
             If dr Is Nothing OrElse Not dr.Read() Then Return Nothing
             Return dr
         End Function
 
         ''' <summary>The name of udt, keyed by its company and code; False when there is none.</summary>
-        Protected Function fncName_Get(ByVal strTable As String, ByRef udt As CodeName_Data) As Boolean
-            Dim dr As OracleDataReader = fncRow_Get(strTable, "NM", udt.mintKAISYA, udt.mintCD)
+        Protected Function fncName_Get(ByRef udt As CodeName_Data) As Boolean
+            Dim dr As OracleDataReader = fncRow_Get("NM", udt.mintKAISYA, udt.mintCD)
             If dr Is Nothing Then Return False
             udt.mstrNM = CStr(dr(0))
             Return True
         End Function
 
         ''' <summary>Every CD and NM of the company mintKAISYA into dt, in code order.</summary>
-        Protected Function fncIndex_Get(ByVal strTable As String, ByVal dt As DataTable) As Boolean
-            Dim dr As OracleDataReader = fncSelect("SELECT CD, NM FROM " & strTable & " WHERE KAISYA = :KAISYA ORDER BY CD", "KAISYA", mintKAISYA)
+        Public Function fncSQL_DataTable_Index_Get(ByVal dt As DataTable) As Boolean
+            Dim dr As OracleDataReader = fncSelect("SELECT CD, NM FROM " & mstrTable & " WHERE KAISYA = :KAISYA ORDER BY CD", "KAISYA", mintKAISYA)
             If dr Is Nothing Then Return False
             While dr.Read()
                 dt.Rows.Add(dr(0), dr(1))
@@ -82,16 +93,16 @@ End Namespace
 
 Namespace clsTENPO
     Public Class mclsTENPO
-        Inherits clsCommDB.mclsMaster
+        Inherits clsCommDB.mclsCodeMaster
 
         Public mudtTENPO() As clsCommDB.CodeName_Data
 
-        Public Function fnc店舗_get() As Boolean
-            Return fncName_Get("TENPO", mudtTENPO(0))
-        End Function
+        Public Sub New()
+            MyBase.New("TENPO")
+        End Sub
 
-        Public Function fncSQL_DataTable_Index_Get(ByVal dt As DataTable) As Boolean
-            Return fncIndex_Get("TENPO", dt)
+        Public Function fnc店舗_get() As Boolean
+            Return fncName_Get(mudtTENPO(0))
         End Function
     End Class
 End Namespace
@@ -106,69 +117,69 @@ Namespace clsBUMON
     End Structure
 
     Public Class mclsBUMON
-        Inherits clsCommDB.mclsMaster
+        Inherits clsCommDB.mclsCodeMaster
 
         Public mudtBUMON() As BUMON_Data
 
+        Public Sub New()
+            MyBase.New("BUMON")
+        End Sub
+
         Public Function fnc部門_get() As Boolean
-            Dim dr As OracleDataReader = fncRow_Get("BUMON", "NM, URITAX, SIRTAX", mudtBUMON(0).mintKAISYA, mudtBUMON(0).mintCD)
+            Dim dr As OracleDataReader = fncRow_Get("NM, URITAX, SIRTAX", mudtBUMON(0).mintKAISYA, mudtBUMON(0).mintCD)
             If dr Is Nothing Then Return False
             mudtBUMON(0).mstrNM = CStr(dr(0))
             mudtBUMON(0).mintURITAX = CInt(dr(1))
             mudtBUMON(0).mintSIRTAX = CInt(dr(2))
             Return True
         End Function
-
-        Public Function fncSQL_DataTable_Index_Get(ByVal dt As DataTable) As Boolean
-            Return fncIndex_Get("BUMON", dt)
-        End Function
     End Class
 End Namespace
 
 Namespace clsMAKER
     Public Class mclsMAKER
-        Inherits clsCommDB.mclsMaster
+        Inherits clsCommDB.mclsCodeMaster
 
         Public mudtMAKER() As clsCommDB.CodeName_Data
 
-        Public Function fncメーカ_get() As Boolean
-            Return fncName_Get("MAKER", mudtMAKER(0))
-        End Function
+        Public Sub New()
+            MyBase.New("MAKER")
+        End Sub
 
-        Public Function fncSQL_DataTable_Index_Get(ByVal dt As DataTable) As Boolean
-            Return fncIndex_Get("MAKER", dt)
+        Public Function fncメーカ_get() As Boolean
+            Return fncName_Get(mudtMAKER(0))
         End Function
     End Class
 End Namespace
 
 Namespace clsCLASS
     Public Class mclsCLASS
-        Inherits clsCommDB.mclsMaster
+        Inherits clsCommDB.mclsCodeMaster
 
         Public mudtCLASS() As clsCommDB.CodeName_Data
 
-        Public Function fncクラス_get() As Boolean
-            Return fncName_Get("CLASS", mudtCLASS(0))
-        End Function
+        Public Sub New()
+            MyBase.New("CLASS")
+        End Sub
 
-        Public Function fncSQL_DataTable_Index_Get(ByVal dt As DataTable) As Boolean
-            Return fncIndex_Get("CLASS", dt)
+        Public Function fncクラス_get() As Boolean
+            Return fncName_Get(mudtCLASS(0))
         End Function
     End Class
 End Namespace
 
 Namespace clsSIIRE
     Public Class mclsSIIRE
-        Inherits clsCommDB.mclsMaster
+        Inherits clsCommDB.mclsCodeMaster
 
         Public mudtSIIRE() As clsCommDB.CodeName_Data
 
-        Public Function fnc仕入先_get() As Boolean
-            Return fncName_Get("SIIRE", mudtSIIRE(0))
-        End Function
+        Public Sub New()
+            MyBase.New("SIIRE")
+        End Sub
 
-        Public Function fncSQL_DataTable_Index_Get(ByVal dt As DataTable) As Boolean
-            Return fncIndex_Get("SIIRE", dt)
+        Public Function fnc仕入先_get() As Boolean
+            Return fncName_Get(mudtSIIRE(0))
         End Function
     End Class
 End Namespace
