@@ -84,17 +84,11 @@ Namespace clsCommDB
 
         ''' <summary>The server's date (yyyymmdd) and time (hhmmss).</summary>
         Public Function pfcGetSysdate() As Boolean
-            Dim strSQL As String = "SELECT DATE_FORMAT(NOW(), '%Y%m%d'), DATE_FORMAT(NOW(), '%H%i%s') FROM DUAL"
-            Try
-                Dim dr As OracleDataReader = New OracleCommand(strSQL, mcnnMate).ExecuteReader()
-                dr.Read()
-                mintSYSDATE = CInt(dr(0))
-                mintSYSDATE_Time = CInt(dr(1))
-                Return True
-            Catch ex As Exception
-                psbログ出力ERR("pfcGetSysdate", strSQL, ex)
-                Return False
-            End Try
+            Dim dr As OracleDataReader = fncSelect(mcnnMate, "pfcGetSysdate", "SELECT DATE_FORMAT(NOW(), '%Y%m%d'), DATE_FORMAT(NOW(), '%H%i%s') FROM DUAL")
+            If dr Is Nothing OrElse Not dr.Read() Then Return False
+            mintSYSDATE = CInt(dr(0))
+            mintSYSDATE_Time = CInt(dr(1))
+            Return True
         End Function
 
         ''' <summary>Ends the database session; the connection may already be closed.</summary>
@@ -104,18 +98,26 @@ Namespace clsCommDB
 
         ''' <summary>Message intNo/intSub of the message master into mstrMsg_1; False when there is none.</summary>
         Public Function FncGET_MSG(ByVal intNo As Integer, ByVal intSub As Integer) As Boolean
-            Dim strSQL As String = "SELECT MSG1 FROM MSG WHERE CD = :CD AND SUB = :SUB"
+            Dim dr As OracleDataReader = fncSelect(mcnnMate, "FncGET_MSG", "SELECT MSG1 FROM MSG WHERE CD = :CD AND SUB = :SUB", "CD", intNo, "SUB", intSub)
+            If dr Is Nothing OrElse Not dr.Read() Then Return False
+            mstrMsg_1 = CStr(dr(0))
+            Return True
+        End Function
+
+        ''' <summary>
+        ''' Runs strSQL on cnn with the parameters given as name, value, name, value …; Nothing after
+        ''' an error, which is logged under strPGMID.
+        ''' </summary>
+        Friend Function fncSelect(ByVal cnn As OracleConnection, ByVal strPGMID As String, ByVal strSQL As String, ByVal ParamArray objParams() As Object) As OracleDataReader
             Try
-                Dim cmd As New OracleCommand(strSQL, mcnnMate)
-                cmd.Parameters.AddWithValue("CD", intNo)
-                cmd.Parameters.AddWithValue("SUB", intSub)
-                Dim dr As OracleDataReader = cmd.ExecuteReader()
-                If Not dr.Read() Then Return False
-                mstrMsg_1 = CStr(dr(0))
-                Return True
+                Dim cmd As New OracleCommand(strSQL, cnn)
+                For i As Integer = 0 To objParams.Length - 2 Step 2
+                    cmd.Parameters.AddWithValue(CStr(objParams(i)), objParams(i + 1))
+                Next
+                Return cmd.ExecuteReader()
             Catch ex As Exception
-                psbログ出力ERR("FncGET_MSG", strSQL, ex)
-                Return False
+                psbログ出力ERR(strPGMID, strSQL, ex)
+                Return Nothing
             End Try
         End Function
 

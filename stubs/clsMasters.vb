@@ -10,18 +10,9 @@ Namespace clsCommDB
         Public mcnnMate As OracleConnection
         Public mobjcommDB As mclsCommDB
 
-        ''' <summary>Runs strSQL with the parameters given as name, value, name, value …; Nothing after an error.</summary>
+        ''' <summary>Runs strSQL with the parameters given as name, value, …; Nothing after an error, which is logged.</summary>
         Protected Function fncSelect(ByVal strSQL As String, ByVal ParamArray objParams() As Object) As OracleDataReader
-            Try
-                Dim cmd As New OracleCommand(strSQL, mcnnMate)
-                For i As Integer = 0 To objParams.Length - 2 Step 2
-                    cmd.Parameters.AddWithValue(CStr(objParams(i)), objParams(i + 1))
-                Next
-                Return cmd.ExecuteReader()
-            Catch ex As Exception
-                mobjcommDB.psbログ出力ERR(Me.GetType().Name, strSQL, ex)
-                Return Nothing
-            End Try
+            Return mobjcommDB.fncSelect(mcnnMate, Me.GetType().Name, strSQL, objParams)
         End Function
     End Class
 
