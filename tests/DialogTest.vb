@@ -22,6 +22,9 @@ Public MustInherit Class DialogTest
     ''' <summary>The codes that the lookup dialog listed, each time it showed.</summary>
     Protected mlstListed As New List(Of Long())
 
+    ''' <summary>The connection setting beside the tests, read once.</summary>
+    Private Shared ReadOnly mstrConnection As String = fncCallerCommDB(False).Xml初期設定.Xmlオラクル
+
     Private WithEvents tmrModal As Timer
     Private mdtDeadline As Date
 
@@ -72,7 +75,7 @@ Public MustInherit Class DialogTest
 
     ''' <summary>Runs SQL on the test database, with @p0, @p1 … as the parameters.</summary>
     Protected Shared Sub subExec(ByVal strSQL As String, ByVal ParamArray objParams() As Object)
-        Using cnn As New MySqlConnection(fncCallerCommDB(False).Xml初期設定.Xmlオラクル), cmd As New MySqlCommand(strSQL, cnn)
+        Using cnn As New MySqlConnection(mstrConnection), cmd As New MySqlCommand(strSQL, cnn)
             For i As Integer = 0 To objParams.Length - 1
                 cmd.Parameters.AddWithValue("@p" & i, objParams(i))
             Next
