@@ -65,6 +65,11 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
         ' default.
         If Me.txt棚番号F.Text = vbNullString Then Me.txt棚番号F.Text = " "
         If Me.txt棚番号T.Text = vbNullString Then Me.txt棚番号T.Text = "zzzzzzzzzzzzzzz"
+        ' A blank product number, report bound or supplier means no condition, as 0 and 9999 do.
+        If Me.txt商品番号.Text = vbNullString Then Me.txt商品番号.Text = "0"
+        If Me.txtレポートF.Text = vbNullString Then Me.txtレポートF.Text = "0"
+        If Me.txtレポートT.Text = vbNullString Then Me.txtレポートT.Text = "9999"
+        If Me.txtSiire_CD.Text = vbNullString Then Me.txtSiire_CD.Text = "0"
 
         ' Company is always the first condition, so every later piece starts with AND.
         mstrSQL_Where = " WHERE  A.KAISYA = " & mintInKaisya
@@ -97,7 +102,10 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
 
         ' pnl価格.Visible（SW）を見る
         If Me.pnl価格.Visible Then
-            ' Commas are stripped first so that input like "1,200" converts to 1200.
+            ' A blank price bound takes its initial value. Commas are stripped first so that
+            ' input like "1,200" converts to 1200.
+            If Me.txt価格F.Text = vbNullString Then Me.txt価格F.Text = CStr(gudt項目Data(9).mlngInitFrom)
+            If Me.txt価格T.Text = vbNullString Then Me.txt価格T.Text = CStr(gudt項目Data(9).mlngInitTo)
             i変換_価格F = txt価格F.Text.Replace(",", "")
             i変換_価格T = txt価格T.Text.Replace(",", "")
 
@@ -225,6 +233,8 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
             Call subChangeState(1)
             Me.dgvBody.Select()
             Me.dgvBody.Rows(0).Cells(0).Selected = True
+        Else
+            intRecCnt = 0
         End If
 
         ' メッセージコントロールに該当件数表示

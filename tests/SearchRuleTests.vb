@@ -47,6 +47,7 @@ Public Class SearchRuleTests
         Assert.That(fncSearchWith(txtSiire, "1002"), [Is].EqualTo({P2, P3}))
         Assert.That(fncSearchWith(txtSiire, "0", frm.txt商品番号, "35"), [Is].EqualTo({P3}))
         Assert.That(fncSearchWith(frm.txt商品番号, "0"), [Is].EqualTo(all))
+        Assert.That(fncSearchWith(frm.txt商品番号, "", txtSiire, "", frm.txtレポートF, "", frm.txtレポートT, ""), [Is].EqualTo(all))
     End Sub
 
     <Test>
@@ -58,6 +59,7 @@ Public Class SearchRuleTests
 
         Assert.That(fncSearch(), [Is].EquivalentTo({P1, P2, P3}), "0 ～ 9,999,999 as defined leaves out no price")
         Assert.That(fncSearchWith(frm.txt価格F, "1,000", frm.txt価格T, "3000"), [Is].EqualTo({P1, P2}))
+        Assert.That(fncSearchWith(frm.txt価格F, "", frm.txt価格T, ""), [Is].EqualTo({P1, P2, P3}), "blank as defined")
         Assert.That(fncSearchWith(frm.txt価格F, "3,000", frm.txt価格T, "3,000"), [Is].EqualTo({P2}))
         frm.rbn売単価.Checked = True
         Assert.That(fncSearchWith(frm.txt価格F, "1500", frm.txt価格T, "1500"), [Is].EqualTo({P1}))
@@ -87,6 +89,7 @@ Public Class SearchRuleTests
         mAnswer = DialogResult.No
         Assert.That(fncSearch(), [Is].Empty)
         Assert.That(mlstMsg.Single(), Does.StartWith("該当のデータ数は 501件です。"))
+        Assert.That(frm.CntFP.mcntFPstrMsg, [Is].Empty, "declined: no rows came")
         mAnswer = DialogResult.Yes
         Assert.That(fncSearch().Length, [Is].EqualTo(501))
         Assert.That(frm.CntFP.mcntFPstrMsg, [Is].EqualTo(" 501件のデータを抽出しました"))
