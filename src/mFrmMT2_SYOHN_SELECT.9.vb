@@ -32,11 +32,11 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
                         .decDKIN = CDec(dgvBody.Rows(intRow).Cells("DKIN").Value)
                         .decUKIN = CDec(dgvBody.Rows(intRow).Cells("UKIN").Value)
                         .intMIX = CInt(dgvBody.Rows(intRow).Cells("MIX").Value)
-                        .decTEIKA = CInt(dgvBody.Rows(intRow).Cells("TEIKA").Value)
-                        .decDKINS = CInt(dgvBody.Rows(intRow).Cells("DKINS").Value)
-                        .decUKINS = CInt(dgvBody.Rows(intRow).Cells("UKINS").Value)
-                        .decDKINZ = CInt(dgvBody.Rows(intRow).Cells("DKINZ").Value)
-                        .decUKINZ = CInt(dgvBody.Rows(intRow).Cells("UKINZ").Value)
+                        .decTEIKA = CDec(dgvBody.Rows(intRow).Cells("TEIKA").Value)
+                        .decDKINS = CDec(dgvBody.Rows(intRow).Cells("DKINS").Value)
+                        .decUKINS = CDec(dgvBody.Rows(intRow).Cells("UKINS").Value)
+                        .decDKINZ = CDec(dgvBody.Rows(intRow).Cells("DKINZ").Value)
+                        .decUKINZ = CDec(dgvBody.Rows(intRow).Cells("UKINZ").Value)
                         .intTENPO = CInt(txt店舗.Text.Trim)
                         .strTenpo = lbl店舗名.Text
                         .strHINBAN = CStr(mDBTableOut.Rows(intRow)("HINBAN"))
@@ -62,7 +62,11 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
                 .decDKIN = CDec(dgvBody.SelectedRows(0).Cells("DKIN").Value)
                 .decUKIN = CDec(dgvBody.SelectedRows(0).Cells("UKIN").Value)
                 .intMIX = CInt(dgvBody.SelectedRows(0).Cells("MIX").Value)
-                .decTEIKA = CInt(dgvBody.SelectedRows(0).Cells("TEIKA").Value)
+                .decTEIKA = CDec(dgvBody.SelectedRows(0).Cells("TEIKA").Value)
+                .decDKINS = CDec(dgvBody.SelectedRows(0).Cells("DKINS").Value)
+                .decUKINS = CDec(dgvBody.SelectedRows(0).Cells("UKINS").Value)
+                .decDKINZ = CDec(dgvBody.SelectedRows(0).Cells("DKINZ").Value)
+                .decUKINZ = CDec(dgvBody.SelectedRows(0).Cells("UKINZ").Value)
                 .intTENPO = CInt(txt店舗.Text.Trim)
                 .strTenpo = lbl店舗名.Text
                 intSelRow = dgvBody.SelectedRows(0).Index
@@ -113,6 +117,7 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
             End With
             dr = cmd.ExecuteReader()
             If dr.Read() Then intCount = CInt(dr(0))
+            dr.Close()
         Catch ex As Exception
             gobjCommDB.psbログ出力ERR(mstrPGMID, strSQL, Nothing)
             intCount = -1

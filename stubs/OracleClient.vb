@@ -118,6 +118,10 @@ Namespace System.Data.OracleClient
                 Return mlstRows(mintRow)(i)
             End Get
         End Property
+
+        Public Sub Close()
+            mlstRows.Clear()
+        End Sub
     End Class
 
     Public NotInheritable Class OracleDataAdapter
