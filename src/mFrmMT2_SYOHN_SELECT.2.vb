@@ -23,7 +23,7 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
         'メーカーコード表示
         objDr = gdtbMaker.Rows(cboメーカーT.SelectedIndex)
         With cboメーカーT
-            Call .SetBounds(intSaveMakerLeft, .Top, intSaveMakerWidth, .Height)
+            If .DroppedDown Then Call .SetBounds(intSaveMakerLeft, .Top, intSaveMakerWidth, .Height)
             Call .Refresh()
         End With
         'TEXTにコードをセット
@@ -90,7 +90,7 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
         '仕入先コード表示
         objDr = gdtbSiire.Rows(cbo仕入.SelectedIndex)
         With cbo仕入
-            Call .SetBounds(intSaveSiireLeft, .Top, intSaveSiireWidth, .Height)
+            If .DroppedDown Then Call .SetBounds(intSaveSiireLeft, .Top, intSaveSiireWidth, .Height)
             Call .Refresh()
         End With
 
@@ -202,7 +202,7 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
         '店舗コードブランク表示
         objDr = gdtbTenpo.Rows(cbo店舗.SelectedIndex)
         With cbo店舗
-            Call .SetBounds(intSaveTenpoLeft, .Top, intSaveTenpoWidth, .Height)
+            If .DroppedDown Then Call .SetBounds(intSaveTenpoLeft, .Top, intSaveTenpoWidth, .Height)
             Call .Refresh()
         End With
         'TEXTにコードをセット

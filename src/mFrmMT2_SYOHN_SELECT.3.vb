@@ -703,6 +703,7 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
                         ' The supplier row is not counted in the start and end lines, so it does
                         ' not change pnlHead's height.
                         lblSiire.Top = gudt項目Data(lngIndex).mintPosY
+                        cbo仕入.Top = gudt項目Data(lngIndex).mintPosY
                         txtSiire_CD.Top = gudt項目Data(lngIndex).mintPosY
                         lblSiire_NM.Top = gudt項目Data(lngIndex).mintPosY
 

@@ -121,9 +121,9 @@ Partial Public Class mFrmMT2_SYOHN_SELECT			'フォームを定義
     drCurrent = CType(gdtbBumon.Rows(cbo部門F.SelectedIndex), DataRow)
     '部門コンボボックスの左端位置・サイズを、関連項目の左位置に戻し設定
     With cbo部門F
-      ' Put back the bounds saved at DropDown. Committing a choice must undo the widening, just as
-      ' closing the list does.
-      .SetBounds(intSaveBumonLeft, .Top, intSaveBumonWidth, .Height)
+      ' With the list open, put back the bounds saved at its DropDown: committing a choice must
+      ' undo the widening, just as closing the list does. Closed, the combo stays where it is.
+      If .DroppedDown Then .SetBounds(intSaveBumonLeft, .Top, intSaveBumonWidth, .Height)
       '再表示(※これがないと、文字が欠ける)
       .Refresh()
     End With
@@ -142,7 +142,7 @@ Partial Public Class mFrmMT2_SYOHN_SELECT			'フォームを定義
     drCurrent = CType(gdtbBumon.Rows(cbo部門T.SelectedIndex), DataRow)
     '部門コンボボックスの左端位置・サイズを、関連項目の左位置に戻し設定
     With cbo部門T
-      .SetBounds(intSaveBumonLeft, .Top, intSaveBumonWidth, .Height)
+      If .DroppedDown Then .SetBounds(intSaveBumonLeft, .Top, intSaveBumonWidth, .Height)
       '再表示(※これがないと、文字が欠ける)
       .Refresh()
     End With
@@ -285,9 +285,9 @@ Partial Public Class mFrmMT2_SYOHN_SELECT			'フォームを定義
       'DBから１行読込む
       strCSVLine = ""
       For inti = 0 To intColumns - 1
-        ' Each value is followed by a comma, so every line ends with a trailing comma. For
-        ' example, 1 and "A" give "1,A,". A DBNull value gives an empty field.
-        strCSVLine &= row(inti).ToString & ","
+        ' Each value is quoted, its quotes doubled, and followed by a comma, so every line ends
+        ' with a trailing comma. For example, 1 and A"B give "1","A""B",. A DBNull value gives "".
+        strCSVLine &= """" & row(inti).ToString.Replace("""", """""") & ""","
       Next inti
       If gobjCommDB.pfcCSV_Write_Item(mstrPGMID, True, strCSVLine) Then
       Else

@@ -379,9 +379,10 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
         Dim strSelRow As DataRow = gdtbClass.Rows.Item(cboクラスF.SelectedIndex)
         Dim cboSender As ComboBox = Me.cboクラスF
 
-        ' Restore the original bounds before writing the code, so the text box is visible
-        ' again. DropDownClosed restores the same saved values afterwards, which is harmless.
-        cboSender.SetBounds(intSaveClassLeft, cboSender.Top, intSaveClassWidth, cboSender.Height)
+        ' With the list open, restore the bounds saved at its DropDown before writing the code,
+        ' so the text box is visible again. DropDownClosed restores the same values afterwards,
+        ' which is harmless. A choice made with the list closed leaves the combo where it is.
+        If cboSender.DroppedDown Then cboSender.SetBounds(intSaveClassLeft, cboSender.Top, intSaveClassWidth, cboSender.Height)
         cboSender.Refresh()
 
         ' The "####0" format drops leading zeros but keeps a single digit for zero: 7 becomes
@@ -415,7 +416,7 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
         Dim strSelRow As DataRow = gdtbClass.Rows.Item(cboクラスT.SelectedIndex)
         Dim cboSender As ComboBox = Me.cboクラスT
 
-        cboSender.SetBounds(intSaveClassLeft, cboSender.Top, intSaveClassWidth, cboSender.Height)
+        If cboSender.DroppedDown Then cboSender.SetBounds(intSaveClassLeft, cboSender.Top, intSaveClassWidth, cboSender.Height)
         cboSender.Refresh()
 
         Me.txtクラスT.Text = Format(CInt(strSelRow.Item("CD")), "####0")
@@ -535,7 +536,7 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
         Dim strSelRow As DataRow = gdtbMaker.Rows.Item(cboメーカーF.SelectedIndex)
         Dim cboSender As ComboBox = Me.cboメーカーF
 
-        cboSender.SetBounds(intSaveMakerLeft, cboSender.Top, intSaveMakerWidth, cboSender.Height)
+        If cboSender.DroppedDown Then cboSender.SetBounds(intSaveMakerLeft, cboSender.Top, intSaveMakerWidth, cboSender.Height)
         cboSender.Refresh()
 
         Me.txtメーカーF.Text = Format(CLng(strSelRow.Item("CD")), "####0")

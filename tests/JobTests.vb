@@ -85,7 +85,7 @@ Public Class JobTests
         With frm.mudtOutSYOHN(0)
             Assert.That({ .lngCD, .intBUMON, .intMAKER, .intTENPO}, [Is].EqualTo({4900000000028, 10, 100, 0}))
             Assert.That({ .strSYOHNNM, .strHINBAN}, [Is].EqualTo({"シャツ白M", "A-100"}), "品番 in full, though blanked in the list")
-            Assert.That(.decUKIN, [Is].EqualTo(2600))
+            Assert.That({ .decUKIN, .decTEIKA, .decDKINS, .decUKINS, .decDKINZ, .decUKINZ}, [Is].EqualTo({2600, 2200, 1100, 2200, 1000, 2600}))
         End With
     End Sub
 
@@ -141,12 +141,14 @@ Public Class JobTests
     Public Sub Job08_DropDownFillsCodeAndName()
         fncOpen()
         Dim miCommitted As MethodInfo = GetType(ComboBox).GetMethod("OnSelectionChangeCommitted", BindingFlags.NonPublic Or BindingFlags.Instance)
+        Dim rctBumonF As Rectangle = frm.cbo部門F.Bounds
         frm.cbo部門F.SelectedIndex = 1
         miCommitted.Invoke(frm.cbo部門F, {EventArgs.Empty})
         CType(fncCtl("cbo仕入"), ComboBox).SelectedIndex = 0
         miCommitted.Invoke(CType(fncCtl("cbo仕入"), ComboBox), {EventArgs.Empty})
 
         Assert.That({frm.txt部門F.Text, frm.lbl部門名F.Text}, [Is].EqualTo({"20", "婦人服"}))
+        Assert.That(frm.cbo部門F.Bounds, [Is].EqualTo(rctBumonF), "chosen with the list closed, the combo stays")
         Assert.That({frm.txtSiire_CD.Text, fncCtl("lblSiire_NM").Text}, [Is].EqualTo({"1001", "東京商事"}))
     End Sub
 
