@@ -192,8 +192,9 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
         If Me.txt部門T.Visible = True Then
             ' Copy the start into the end only when the start is above 0, copying is on for row 2,
             ' and the end still holds its initial value. Example: mlngInitTo 9999, end shows 9999,
-            ' start 12 gives end 12; once the user has typed another end, it is left alone.
-            If fncCheck_CLng(Me.txt部門F.Text) > 0 _
+            ' start 12 gives end 12; once the user has typed another end, it is left alone. Not while
+            ' a lookup is open: End holds the 分類 code in the start until a department is picked.
+            If fncCheck_CLng(Me.txt部門F.Text) > 0 AndAlso Not gFrmMs_Get.Visible _
             AndAlso Me.gudt項目Data(2).mintCopyFlag = 1 _
             AndAlso Me.gudt項目Data(2).mlngInitTo = fncCheck_CLng(Me.txt部門T.Text) Then
                 Me.txt部門T.Text = Me.txt部門F.Text

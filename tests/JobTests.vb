@@ -176,7 +176,7 @@ Public Class JobTests
         mquePick.Enqueue(20)
         frm.txt部門F.Focus()
         subKey(Keys.End, frm.txt部門F)
-        Assert.That({frm.txt部門F.Text, frm.lbl部門名F.Text}, [Is].EqualTo({"20", "婦人服"}))
+        Assert.That({frm.txt部門F.Text, frm.lbl部門名F.Text, frm.txt部門T.Text}, [Is].EqualTo({"20", "婦人服", "20"}), "To gets the department, not the 分類")
 
         Assert.That(mlstListed, [Is].EqualTo({New Long() {1, 2}, New Long() {100, 200}, New Long() {1002, 1001}, New Long() {1, 2}, New Long() {10, 20}}))
     End Sub
