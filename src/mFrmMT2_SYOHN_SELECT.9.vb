@@ -39,7 +39,7 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
                         .decUKINZ = CDec(dgvBody.Rows(intRow).Cells("UKINZ").Value)
                         .intTENPO = CInt(txt店舗.Text.Trim)
                         .strTenpo = lbl店舗名.Text
-                        .strHINBAN = CStr(mDBTableOut.Rows(intRow)("HINBAN"))
+                        .strHINBAN = CStr(mDBTableOut.Rows(mDBTable.Rows.IndexOf(CType(dgvBody.Rows(intRow).DataBoundItem, DataRowView).Row))("HINBAN"))
                         .intCOLOR = CInt(dgvBody.Rows(intRow).Cells("COLORNO").Value)
                         .intSIZE = CInt(dgvBody.Rows(intRow).Cells("SIZENO").Value)
 
@@ -69,7 +69,7 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
                 .decUKINZ = CDec(dgvBody.SelectedRows(0).Cells("UKINZ").Value)
                 .intTENPO = CInt(txt店舗.Text.Trim)
                 .strTenpo = lbl店舗名.Text
-                intSelRow = dgvBody.SelectedRows(0).Index
+                intSelRow = mDBTable.Rows.IndexOf(CType(dgvBody.SelectedRows(0).DataBoundItem, DataRowView).Row)
                 .strHINBAN = CStr(mDBTableOut.Rows(intSelRow)("HINBAN"))
                 .intCOLOR = CInt(dgvBody.SelectedRows(0).Cells("COLORNO").Value)
                 .intSIZE = CInt(dgvBody.SelectedRows(0).Cells("SIZENO").Value)

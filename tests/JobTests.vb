@@ -75,9 +75,11 @@ Public Class JobTests
     Public Sub Job04_PickOne_ReturnsTheRowAndCloses()
         subSyohn(4900000000011, "シャツ白S", decUKIN:=2500)
         subSyohn(4900000000028, "シャツ白M", intSIZENO:=2, decUKIN:=2600)
+        subSyohn(4900000000035, "ブラウス", strHINBAN:="B-100")
         fncOpen()
         fncSearch()
-        frm.dgvBody.CurrentCell = frm.dgvBody.Rows(1).Cells("CD")
+        frm.dgvBody.Sort(frm.dgvBody.Columns("SYOHNNM"), ComponentModel.ListSortDirection.Descending)   ' as a click on its header
+        frm.dgvBody.CurrentCell = frm.dgvBody.Rows(2).Cells("CD")
         subKey(Keys.F12)
 
         Assert.That(frm.mblnOutFlag, [Is].True)
@@ -96,6 +98,7 @@ Public Class JobTests
         subSyohn(4900000000035, "ブラウス", intMAKER:=200, strHINBAN:="B-100")
         fncOpen(blnMulti:=True)
         fncSearch()
+        frm.dgvBody.Sort(frm.dgvBody.Columns("SYOHNNM"), ComponentModel.ListSortDirection.Descending)
         subKey(Keys.F7)
         subKey(Keys.F8)
         Assert.That(frm.dgvBody.Rows.Cast(Of DataGridViewRow)().Any(Function(r) CBool(r.Cells("SEL").Value)), [Is].False, "F8 clears all")
@@ -105,7 +108,7 @@ Public Class JobTests
 
         Assert.That(frm.mblnOutFlag, [Is].True)
         Assert.That(frm.mintOutSYOHN_Max, [Is].EqualTo(2))
-        Assert.That(frm.mudtOutSYOHN.Take(2).Select(Function(o) o.lngCD), [Is].EqualTo({4900000000028, 4900000000035}))
+        Assert.That(frm.mudtOutSYOHN.Take(2).Select(Function(o) o.lngCD & " " & o.strHINBAN), [Is].EqualTo({"4900000000011 A-100", "4900000000028 A-100"}))
     End Sub
 
     <Test>
