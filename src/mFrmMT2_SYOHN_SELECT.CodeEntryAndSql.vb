@@ -195,8 +195,8 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
             ' start 12 gives end 12; once the user has typed another end, it is left alone. Not while
             ' a lookup is open: End holds the 分類 code in the start until a department is picked.
             If fncCheck_CLng(Me.txt部門F.Text) > 0 AndAlso Not gFrmMs_Get.Visible _
-            AndAlso Me.gudt項目Data(2).mintCopyFlag = 1 _
-            AndAlso Me.gudt項目Data(2).mlngInitTo = fncCheck_CLng(Me.txt部門T.Text) Then
+            AndAlso Me.gudt項目Data(C_部門).mintCopyFlag = 1 _
+            AndAlso Me.gudt項目Data(C_部門).mlngInitTo = fncCheck_CLng(Me.txt部門T.Text) Then
                 Me.txt部門T.Text = Me.txt部門F.Text
             End If
         End If
@@ -278,8 +278,8 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
         'TToに値をコピーする
         If Me.txtメーカーT.Visible = True Then
             If fncCheck_CLng(Me.txtメーカーF.Text) > 0 _
-            AndAlso Me.gudt項目Data(3).mintCopyFlag = 1 _
-            AndAlso Me.gudt項目Data(3).mlngInitTo = fncCheck_CLng(Me.txtメーカーT.Text) Then
+            AndAlso Me.gudt項目Data(C_メーカー).mintCopyFlag = 1 _
+            AndAlso Me.gudt項目Data(C_メーカー).mlngInitTo = fncCheck_CLng(Me.txtメーカーT.Text) Then
                 Me.txtメーカーT.Text = Me.txtメーカーF.Text
             End If
         End If
@@ -355,8 +355,8 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
         'TToに値をコピーする
         If Me.txtクラスT.Visible = True Then
             If fncCheck_CLng(Me.txtクラスF.Text) > 0 _
-            AndAlso Me.gudt項目Data(4).mintCopyFlag = 1 _
-            AndAlso Me.gudt項目Data(4).mlngInitTo = fncCheck_CLng(Me.txtクラスT.Text) Then
+            AndAlso Me.gudt項目Data(C_クラス).mintCopyFlag = 1 _
+            AndAlso Me.gudt項目Data(C_クラス).mlngInitTo = fncCheck_CLng(Me.txtクラスT.Text) Then
                 Me.txtクラスT.Text = Me.txtクラスF.Text
             End If
         End If
@@ -405,8 +405,8 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
             ' Row 5 of gudt項目Data holds the copy settings for the registration date; rows 2, 3, 4
             ' and 9 serve department, maker, class and price.
             If fncCheck_CLng(Me.txt登録日付F.Text) > 0 _
-            AndAlso Me.gudt項目Data(5).mintCopyFlag = 1 _
-            AndAlso Me.gudt項目Data(5).mlngInitTo = fncCheck_CLng(Me.txt登録日付T.Text) Then
+            AndAlso Me.gudt項目Data(C_登録日付).mintCopyFlag = 1 _
+            AndAlso Me.gudt項目Data(C_登録日付).mlngInitTo = fncCheck_CLng(Me.txt登録日付T.Text) Then
                 Me.txt登録日付T.Text = Me.txt登録日付F.Text
             End If
         End If
@@ -415,7 +415,7 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
     Private Sub txt棚番号F_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt棚番号F.LostFocus
         ' Unlike the other ranges, the shelf end is overwritten whenever copying is on, even when
         ' the start is empty or the end was already edited.
-        If Me.gudt項目Data(6).mintCopyFlag = 1 Then
+        If Me.gudt項目Data(C_棚番号).mintCopyFlag = 1 Then
             Me.txt棚番号T.Text = Me.txt棚番号F.Text
         End If
     End Sub
@@ -427,8 +427,8 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
     Private Sub txt価格F_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt価格F.LostFocus
         If Me.txt価格T.Visible = True Then
             If fncCheck_CLng(Me.txt価格F.Text) > 0 _
-            AndAlso Me.gudt項目Data(9).mintCopyFlag = 1 _
-            AndAlso Me.gudt項目Data(9).mlngInitTo = fncCheck_CLng(Me.txt価格T.Text) Then
+            AndAlso Me.gudt項目Data(C_価格).mintCopyFlag = 1 _
+            AndAlso Me.gudt項目Data(C_価格).mlngInitTo = fncCheck_CLng(Me.txt価格T.Text) Then
                 Me.txt価格T.Text = Me.txt価格F.Text
             End If
         End If

@@ -251,7 +251,7 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
 
         'gudt項目Data()の初期化 strDataの配列を参考にしている（intHomeのみ）---start---
 
-        gudt項目Data(0).mintHome = 14       '棚位置のHome値初期化
+        gudt項目Data(C_タイトル).mintHome = 14       '棚位置のHome値初期化
 
         '初期化---end---
 
@@ -260,28 +260,28 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
         strData = Split(mXml画面定義.Xmlタイトル, ",")
         ' The Home value of 14 preset on item 0 survives only when the title definition has no
         ' more than one field.
-        Call sub各項目定義変換処理(strData, 0)
+        Call sub各項目定義変換処理(strData, C_タイトル)
         '店
         strData = Split(mXml画面定義.Xml店舗, ",")
-        Call sub各項目定義変換処理(strData, 1)
+        Call sub各項目定義変換処理(strData, C_店舗)
         '部門
         strData = Split(mXml画面定義.Xml部門, ",")
-        Call sub各項目定義変換処理(strData, 2)
+        Call sub各項目定義変換処理(strData, C_部門)
         'メーカー
         strData = Split(mXml画面定義.Xmlメーカー, ",")
-        Call sub各項目定義変換処理(strData, 3)
+        Call sub各項目定義変換処理(strData, C_メーカー)
         'クラス
         strData = Split(mXml画面定義.Xmlクラス, ",")
-        Call sub各項目定義変換処理(strData, 4)
+        Call sub各項目定義変換処理(strData, C_クラス)
         '登録日付
         strData = Split(mXml画面定義.Xml登録日付, ",")
-        Call sub各項目定義変換処理(strData, 5)
+        Call sub各項目定義変換処理(strData, C_登録日付)
         '棚番号
         strData = Split(mXml画面定義.Xml棚番号, ",")
-        Call sub各項目定義変換処理(strData, 6)
+        Call sub各項目定義変換処理(strData, C_棚番号)
         '商品名
         strData = Split(mXml画面定義.Xml商品名, ",")
-        Call sub各項目定義変換処理(strData, 7)
+        Call sub各項目定義変換処理(strData, C_商品名)
 
         '商品番号
         If mXml画面定義.Xml商品番号 = Nothing Then
@@ -289,26 +289,26 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
             ' When an optional entry is missing, item 8 is neither overwritten nor flagged 0, so
             ' it keeps whatever it held before. The same applies to items 9, 10 and 11.
             strData = Split(mXml画面定義.Xml商品番号, ",")
-            Call sub各項目定義変換処理(strData, 8)
+            Call sub各項目定義変換処理(strData, C_商品番号)
         End If
 
         '価格
         If mXml画面定義.Xml価格 = Nothing Then
         Else
             strData = Split(mXml画面定義.Xml価格, ",")
-            Call sub各項目定義変換処理(strData, 9)
+            Call sub各項目定義変換処理(strData, C_価格)
         End If
 
         '検索方法
         Dim strData1() As String
         strData1 = Split(mXml画面定義.Xml検索方法, ",")
-        Call subラジオボタン定義変換処理(strData1, 1)
+        Call subラジオボタン定義変換処理(strData1, C_検索方法)
 
         'レポート
         If mXml画面定義.Xmlレポート = Nothing Then
         Else
             strData = Split(mXml画面定義.Xmlレポート, ",")
-            Call sub各項目定義変換処理(strData, 10)
+            Call sub各項目定義変換処理(strData, C_レポート)
         End If
 
         '仕入先
@@ -318,7 +318,7 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
             mintSiire_Type = 0
         Else
             strData = Split(mXml画面定義.Xml仕入先, ",")
-            Call sub各項目定義変換処理(strData, 11)
+            Call sub各項目定義変換処理(strData, C_仕入先)
         End If
 
     End Sub

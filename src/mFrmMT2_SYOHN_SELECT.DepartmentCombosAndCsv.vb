@@ -61,8 +61,8 @@ Partial Public Class mFrmMT2_SYOHN_SELECT			'フォームを定義
     objCbo.SetBounds(txt部門F.Left, objCbo.Top, _
      CType(intSaveBumonLeft - txt部門F.Left, Integer) + _
      CType(objCbo.Size.Width, Integer), objCbo.Height)
-    ' Show at most C_レポート (10) items before the list scrolls.
-    objCbo.MaxDropDownItems = C_レポート
+    ' Show at most 10 items before the list scrolls.
+    objCbo.MaxDropDownItems = 10
 
     objCbo = Nothing
   End Sub
@@ -93,7 +93,7 @@ Partial Public Class mFrmMT2_SYOHN_SELECT			'フォームを定義
     objCbo.SetBounds(txt部門T.Left, objCbo.Top, _
      CType(intSaveBumonLeft - txt部門T.Left, Integer) + _
      CType(objCbo.Size.Width, Integer), objCbo.Height)
-    objCbo.MaxDropDownItems = C_レポート
+    objCbo.MaxDropDownItems = 10
 
     objCbo = Nothing
   End Sub

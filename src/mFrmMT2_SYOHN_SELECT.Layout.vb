@@ -24,7 +24,7 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
     Private Sub sub画面項目セット処理()
 
         '固有処理→ここから↓
-        gHeaderTitle = RTrim(gudt項目Data(0).mstrMemo1)
+        gHeaderTitle = RTrim(gudt項目Data(C_タイトル).mstrMemo1)
         '固有処理→ここまで↑
 
         '初期化
@@ -42,9 +42,9 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
         ' first half of gudt項目Data is read.
         For lngIndex = 1 To mintMax_項目 / 2
             Select Case lngIndex
-                Case 1
+                Case C_店舗
                     '店舗
-                    If gudt項目Data(lngIndex).mintFlag = 1 Then
+                    If gudt項目Data(lngIndex).mintFlag = C_有効 Then
                         'ラベル及びテキストの表示位置を変更
                         lbl店舗.Left = gudt項目Data(lngIndex).mintPosX
                         ' Every column of an item is offset from the same mintPosX, and all of
@@ -106,15 +106,15 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
                         txt店舗.NnsMaxByte = gudt項目Data(lngIndex).mintNnsMaxByte
                         txt店舗.MaxLength = gudt項目Data(lngIndex).mintNnsMaxByte
                         'タグセット
-                        txt店舗.Tag = 1
+                        txt店舗.Tag = C_店舗
                         'ラベル及びテキストのTop位置判定（開始・終了の位置を確保）
                         If intStartLine > txt店舗.Top Then intStartLine = txt店舗.Top
                         If intEndLine < txt店舗.Top + txt店舗.Height Then intEndLine = txt店舗.Top + txt店舗.Height
                     End If
 
-                Case 2
+                Case C_部門
                     '部門
-                    If gudt項目Data(lngIndex).mintFlag = 1 Then
+                    If gudt項目Data(lngIndex).mintFlag = C_有効 Then
                         'ラベル及びテキストの表示位置を変更
                         lbl部門.Left = gudt項目Data(lngIndex).mintPosX
                         txt部門F.Left = gudt項目Data(lngIndex).mintPosX + C_Left_FrTx
@@ -194,18 +194,18 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
                         cbo部門F.MaxLength = gudt項目Data(lngIndex).mintNnsMaxByte
                         cbo部門T.MaxLength = gudt項目Data(lngIndex).mintNnsMaxByte
                         'タグセット
-                        txt部門F.Tag = 2
+                        txt部門F.Tag = C_部門
                         ' The Tag holds the item's Case number, so both boxes of a range carry the
                         ' same value.
-                        txt部門T.Tag = 2
+                        txt部門T.Tag = C_部門
                         'ラベル及びテキストのTop位置判定（開始・終了の位置を確保）
                         If intStartLine > txt部門F.Top Then intStartLine = txt部門F.Top
                         If intEndLine < txt部門F.Top + txt部門F.Height Then intEndLine = txt部門F.Top + txt部門F.Height
                     End If
 
-                Case 3
+                Case C_メーカー
                     'メーカー
-                    If gudt項目Data(lngIndex).mintFlag = 1 Then
+                    If gudt項目Data(lngIndex).mintFlag = C_有効 Then
                         'ラベル及びテキストの表示位置を変更
                         lblメーカー.Left = gudt項目Data(lngIndex).mintPosX
                         txtメーカーF.Left = gudt項目Data(lngIndex).mintPosX + C_Left_FrTx
@@ -274,16 +274,16 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
                         cboメーカーF.MaxLength = gudt項目Data(lngIndex).mintNnsMaxByte
                         cboメーカーT.MaxLength = gudt項目Data(lngIndex).mintNnsMaxByte
                         'タグセット
-                        txtメーカーF.Tag = 3
-                        txtメーカーT.Tag = 3
+                        txtメーカーF.Tag = C_メーカー
+                        txtメーカーT.Tag = C_メーカー
                         'ラベル及びテキストのTop位置判定（開始・終了の位置を確保）
                         If intStartLine > txtメーカーF.Top Then intStartLine = txtメーカーF.Top
                         If intEndLine < txtメーカーF.Top + txtメーカーF.Height Then intEndLine = txtメーカーF.Top + txtメーカーF.Height
                     End If
 
-                Case 4
+                Case C_クラス
                     'クラス
-                    If gudt項目Data(lngIndex).mintFlag = 1 Then
+                    If gudt項目Data(lngIndex).mintFlag = C_有効 Then
                         'ラベル及びテキストの表示位置を変更
                         lblクラス.Left = gudt項目Data(lngIndex).mintPosX
                         txtクラスF.Left = gudt項目Data(lngIndex).mintPosX + C_Left_FrTx
@@ -353,17 +353,17 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
                         txtクラスT.MaxLength = gudt項目Data(lngIndex).mintNnsMaxByte
                         cboクラスT.MaxLength = gudt項目Data(lngIndex).mintNnsMaxByte
                         'タグセット
-                        txtクラスF.Tag = 4
-                        txtクラスT.Tag = 4
+                        txtクラスF.Tag = C_クラス
+                        txtクラスT.Tag = C_クラス
                         'ラベル及びテキストのTop位置判定（開始・終了の位置を確保）
                         If intStartLine > txtクラスF.Top Then intStartLine = txtクラスF.Top
                         If intEndLine < txtクラスF.Top + txtクラスF.Height Then intEndLine = txtクラスF.Top + txtクラスF.Height
                     End If
 
 
-                Case 5
+                Case C_登録日付
                     '登録日付
-                    If gudt項目Data(lngIndex).mintFlag = 1 Then
+                    If gudt項目Data(lngIndex).mintFlag = C_有効 Then
                         'ラベル及びテキストの表示位置を変更
                         lbl登録日付.Left = gudt項目Data(lngIndex).mintPosX
                         txt登録日付F.Left = gudt項目Data(lngIndex).mintPosX + C_Left_FrTx
@@ -417,17 +417,17 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
                         txt登録日付F.MaxLength = gudt項目Data(lngIndex).mintNnsMaxByte
                         txt登録日付T.MaxLength = gudt項目Data(lngIndex).mintNnsMaxByte
                         'タグセット
-                        txt登録日付F.Tag = 5
-                        txt登録日付T.Tag = 5
+                        txt登録日付F.Tag = C_登録日付
+                        txt登録日付T.Tag = C_登録日付
                         'ラベル及びテキストのTop位置判定（開始・終了の位置を確保）
                         If intStartLine > txt登録日付F.Top Then intStartLine = txt登録日付F.Top
                         If intEndLine < txt登録日付F.Top + txt登録日付F.Height Then intEndLine = txt登録日付F.Top + txt登録日付F.Height
                     End If
 
 
-                Case 6
+                Case C_棚番号
                     '棚番号
-                    If gudt項目Data(lngIndex).mintFlag = 1 Then
+                    If gudt項目Data(lngIndex).mintFlag = C_有効 Then
                         'ラベル及びテキストの表示位置を変更
                         lbl棚番号.Left = gudt項目Data(lngIndex).mintPosX
                         txt棚番号F.Left = gudt項目Data(lngIndex).mintPosX + C_Left_FrTx
@@ -477,16 +477,16 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
                         txt棚番号F.MaxLength = gudt項目Data(lngIndex).mintNnsMaxByte
                         txt棚番号T.MaxLength = gudt項目Data(lngIndex).mintNnsMaxByte
                         'タグセット
-                        txt棚番号F.Tag = 6
-                        txt棚番号T.Tag = 6
+                        txt棚番号F.Tag = C_棚番号
+                        txt棚番号T.Tag = C_棚番号
                         'ラベル及びテキストのTop位置判定（開始・終了の位置を確保）
                         If intStartLine > txt棚番号F.Top Then intStartLine = txt棚番号F.Top
                         If intEndLine < txt棚番号F.Top + txt棚番号F.Height Then intEndLine = txt棚番号F.Top + txt棚番号F.Height
                     End If
 
-                Case 7
+                Case C_商品名
                     '商品名
-                    If gudt項目Data(lngIndex).mintFlag = 1 Then
+                    If gudt項目Data(lngIndex).mintFlag = C_有効 Then
                         'ラベル及びテキストの表示位置を変更
                         lbl商品名.Left = gudt項目Data(lngIndex).mintPosX
                         txt商品名.Left = gudt項目Data(lngIndex).mintPosX + C_Left_FrTx
@@ -518,15 +518,15 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
                         txt商品名.NnsMaxByte = gudt項目Data(lngIndex).mintNnsMaxByte
                         txt商品名.MaxLength = gudt項目Data(lngIndex).mintNnsMaxByte
                         'タグセット
-                        txt商品名.Tag = 7
+                        txt商品名.Tag = C_商品名
                         'ラベル及びテキストのTop位置判定（開始・終了の位置を確保）
                         If intStartLine > txt商品名.Top Then intStartLine = txt商品名.Top
                         If intEndLine < txt商品名.Top + txt商品名.Height Then intEndLine = txt商品名.Top + txt商品名.Height
                     End If
 
-                Case 8
+                Case C_商品番号
                     '商品番号
-                    If gudt項目Data(lngIndex).mintFlag = 1 Then
+                    If gudt項目Data(lngIndex).mintFlag = C_有効 Then
                         'ラベル及びテキストの表示位置を変更
                         lbl商品番号.Left = gudt項目Data(lngIndex).mintPosX
                         txt商品番号.Left = gudt項目Data(lngIndex).mintPosX + C_Left_FrTx
@@ -560,15 +560,15 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
                         txt商品番号.NnsMaxByte = gudt項目Data(lngIndex).mintNnsMaxByte
                         txt商品番号.MaxLength = gudt項目Data(lngIndex).mintNnsMaxByte
                         'タグセット
-                        txt商品番号.Tag = 8
+                        txt商品番号.Tag = C_商品番号
                         'ラベル及びテキストのTop位置判定（開始・終了の位置を確保）
                         If intStartLine > txt商品番号.Top Then intStartLine = txt商品番号.Top
                         If intEndLine < txt商品番号.Top + txt商品番号.Height Then intEndLine = txt商品番号.Top + txt商品番号.Height
                     End If
 
-                Case 9
+                Case C_価格
                     '価格
-                    If gudt項目Data(lngIndex).mintFlag = 1 Then
+                    If gudt項目Data(lngIndex).mintFlag = C_有効 Then
                         'ラベル及びテキストの表示位置を変更
                         pnl価格.Left = gudt項目Data(lngIndex).mintPosX
                         ' The price row has no text label. The From box starts right after pnl価格,
@@ -623,16 +623,16 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
                         txt価格F.MaxLength = gudt項目Data(lngIndex).mintNnsMaxByte
                         txt価格T.MaxLength = gudt項目Data(lngIndex).mintNnsMaxByte
                         'タグセット
-                        txt価格F.Tag = 9
-                        txt価格T.Tag = 9
+                        txt価格F.Tag = C_価格
+                        txt価格T.Tag = C_価格
                         'ラベル及びテキストのTop位置判定（開始・終了の位置を確保）
                         If intStartLine > txt価格F.Top Then intStartLine = txt価格F.Top
                         If intEndLine < txt価格F.Top + txt価格F.Height Then intEndLine = txt価格F.Top + txt価格F.Height
                     End If
 
-                Case 10
+                Case C_レポート
                     'レポート名
-                    If gudt項目Data(lngIndex).mintFlag = 1 Then
+                    If gudt項目Data(lngIndex).mintFlag = C_有効 Then
                         'ラベル及びテキストの表示位置を変更
                         lblレポート.Left = gudt項目Data(lngIndex).mintPosX
                         txtレポートF.Left = gudt項目Data(lngIndex).mintPosX + C_Left_FrTx
@@ -690,9 +690,9 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
                         If intEndLine < txtレポートF.Top + txtレポートF.Height Then intEndLine = txtレポートF.Top + txtレポートF.Height
                     End If
 
-                Case 11
+                Case C_仕入先
 
-                    If gudt項目Data(lngIndex).mintFlag = 1 Then
+                    If gudt項目Data(lngIndex).mintFlag = C_有効 Then
                         '仕入先
                         'ラベル及びテキストの表示位置を変更
                         lblSiire.Left = gudt項目Data(lngIndex).mintPosX + C_Left_ToTx - 424
@@ -726,7 +726,7 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
                         txtSiire_CD.NnsMaxByte = gudt項目Data(lngIndex).mintNnsMaxByte
                         txtSiire_CD.MaxLength = gudt項目Data(lngIndex).mintNnsMaxByte
                         'タグセット
-                        txtSiire_CD.Tag = 11
+                        txtSiire_CD.Tag = C_仕入先
                     Else
                         ' A hidden supplier item forces mintSiire_Type to 0. When the item is
                         ' shown, the value is left as it was.
@@ -738,8 +738,8 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
         '検索方法
         For lngIndex = 1 To 2
             ' Only entry 1 of gudtラジオボタン項目Data is read, even though the loop runs twice.
-            If lngIndex = 1 Then
-                If gudtラジオボタン項目Data(lngIndex).mintFlag = 1 Then
+            If lngIndex = C_検索方法 Then
+                If gudtラジオボタン項目Data(lngIndex).mintFlag = C_有効 Then
                     'ラジオボタン項目が存在した場合は表示させる
                     gbx検索方法.Enabled = True
                     gbx検索方法.Visible = True

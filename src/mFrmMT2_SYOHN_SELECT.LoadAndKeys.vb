@@ -328,14 +328,14 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
         cntTextBox(7) = txtクラスT
         cntTextBox(8) = txt登録日付F
         cntTextBox(9) = txt登録日付T
-        cntTextBox(C_レポート) = txt棚番号F
+        cntTextBox(10) = txt棚番号F
         cntTextBox(11) = txt棚番号T
-        cntTextBox(F選択) = txt商品名
+        cntTextBox(12) = txt商品名
 
 
         'テキストのイベント追加
-        For i = 1 To F選択
-            ' The loop runs over slots 1 through F選択, so every slot in that range must be filled
+        For i = 1 To 12
+            ' The loop runs over slots 1 through 12, so every slot in that range must be filled
             ' above, or AddHandler meets Nothing.
             AddHandler cntTextBox(i).Leave, AddressOf subTextBox_Leave
             AddHandler cntTextBox(i).GotFocus, AddressOf subTextBox_GotFocus
@@ -346,37 +346,37 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
 
         'ファンクション設定
         CntFP.mcntFPintF_FUNC(0) = True
-        CntFP.mcntFPintF_FUNC(1) = True
-        CntFP.mcntFPstrL_NAME(1) = "F" & 1
-        CntFP.mcntFPstrB_NAME(1) = "戻る"
-        CntFP.mcntFPcolBColor(1) = Color.LightCoral
-        CntFP.mcntFPcolFColor(1) = Color.Black
+        CntFP.mcntFPintF_FUNC(F終了) = True
+        CntFP.mcntFPstrL_NAME(F終了) = "F" & F終了
+        CntFP.mcntFPstrB_NAME(F終了) = "戻る"
+        CntFP.mcntFPcolBColor(F終了) = Color.LightCoral
+        CntFP.mcntFPcolFColor(F終了) = Color.Black
 
-        CntFP.mcntFPintF_FUNC(3) = True
-        CntFP.mcntFPstrL_NAME(3) = "F" & 3
-        CntFP.mcntFPstrB_NAME(3) = "中止"
-        CntFP.mcntFPcolBColor(3) = Color.LightPink
-        CntFP.mcntFPcolFColor(3) = Color.Red
+        CntFP.mcntFPintF_FUNC(F中止) = True
+        CntFP.mcntFPstrL_NAME(F中止) = "F" & F中止
+        CntFP.mcntFPstrB_NAME(F中止) = "中止"
+        CntFP.mcntFPcolBColor(F中止) = Color.LightPink
+        CntFP.mcntFPcolFColor(F中止) = Color.Red
 
         If mblnMultiSelect = True Then
-            CntFP.mcntFPintF_FUNC(7) = True
-            CntFP.mcntFPstrL_NAME(7) = "F" & 7
-            CntFP.mcntFPstrB_NAME(7) = "全対象"
-            CntFP.mcntFPcolBColor(7) = gcolB変更
-            CntFP.mcntFPcolFColor(7) = gcolF印字
+            CntFP.mcntFPintF_FUNC(F全対象) = True
+            CntFP.mcntFPstrL_NAME(F全対象) = "F" & F全対象
+            CntFP.mcntFPstrB_NAME(F全対象) = "全対象"
+            CntFP.mcntFPcolBColor(F全対象) = gcolB変更
+            CntFP.mcntFPcolFColor(F全対象) = gcolF印字
 
-            CntFP.mcntFPintF_FUNC(8) = True
-            CntFP.mcntFPstrL_NAME(8) = "F" & 8
-            CntFP.mcntFPstrB_NAME(8) = "全対外"
-            CntFP.mcntFPcolBColor(8) = gcolB変更
-            CntFP.mcntFPcolFColor(8) = gcolF削除
+            CntFP.mcntFPintF_FUNC(F全対外) = True
+            CntFP.mcntFPstrL_NAME(F全対外) = "F" & F全対外
+            CntFP.mcntFPstrB_NAME(F全対外) = "全対外"
+            CntFP.mcntFPcolBColor(F全対外) = gcolB変更
+            CntFP.mcntFPcolFColor(F全対外) = gcolF削除
         End If
 
-        CntFP.mcntFPintF_FUNC(11) = True
-        CntFP.mcntFPstrL_NAME(11) = "F" & 11
-        CntFP.mcntFPstrB_NAME(11) = "検索"
-        CntFP.mcntFPcolBColor(11) = Color.LightGray
-        CntFP.mcntFPcolFColor(11) = Color.Black
+        CntFP.mcntFPintF_FUNC(F検索) = True
+        CntFP.mcntFPstrL_NAME(F検索) = "F" & F検索
+        CntFP.mcntFPstrB_NAME(F検索) = "検索"
+        CntFP.mcntFPcolBColor(F検索) = Color.LightGray
+        CntFP.mcntFPcolFColor(F検索) = Color.Black
 
         CntFP.mcntFPintF_FUNC(F選択) = False
         CntFP.mcntFPstrL_NAME(F選択) = "F" & F選択
@@ -449,7 +449,7 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
     Private Sub CntFP_cntFkey_Down(e As Integer) Handles CntFP.cntFkey_Down
         'ファンクション
         Select Case e
-            Case 1
+            Case F終了
                 ' The connection is closed only when this form opened it. A connection passed in
                 ' from the caller stays open.
                 If gblnDBOpen Then
@@ -458,19 +458,19 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
                 ' False tells the caller no products were returned.
                 mblnOutFlag = False
                 Close()
-            Case 3
+            Case F中止
                 subProc_Cancel()
-            Case 5
+            Case F全選択
                 subProc_全選択()
-            Case 6
+            Case F全解除
                 subProc_全解除()
-            Case 8
+            Case F全対外
                 subProc_全対外()
-            Case 7
+            Case F全対象
                 subProc_全対象()
-            Case 11
+            Case F検索
                 subSearch_Syori()
-            Case 12
+            Case F選択
                 ' The output data must be set before the flag and Close, so the caller sees
                 ' finished data once mblnOutFlag is True.
                 subOutData_Set()
@@ -507,7 +507,7 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
             txt部門T.Text = mstrBumon
             lbl部門名T.Text = mstrBumonNm
         ElseIf e.KeyCode = Keys.End Then    'endキーで次の項目に移動
-            SubEnd_Key_Down(C_Top_Note)
+            SubEnd_Key_Down(22)
         End If
     End Sub
 

@@ -3,8 +3,6 @@ Imports System.Data.OracleClient
 Partial Public Class mFrmMT2_SYOHN_SELECT
     Inherits System.Windows.Forms.Form
 
-    Private Const C_Top_Note As Integer = 22
-
     '選択データの出力設定
     Private Sub subOutData_Set()
         Dim intRow As Integer
@@ -186,7 +184,7 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
                                 SubEnd_Key_Down(21)
                             Case 22
                                 txt部門T.Text = Format(.mlngOutCD, "###0")
-                                SubEnd_Key_Down(C_Top_Note)
+                                SubEnd_Key_Down(22)
                         End Select
                     End If
                 End If

@@ -32,7 +32,6 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
         Dim intDATE_T As Integer
         Dim strTANA_F As String
         Dim strTANA_T As String
-        Dim mintDbRecord As Integer
         Dim intRecCnt As Integer
 
         Dim strWk_List As String
@@ -104,16 +103,16 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
         If Me.pnl価格.Visible Then
             ' A blank price bound takes its initial value. Commas are stripped first so that
             ' input like "1,200" converts to 1200.
-            If Me.txt価格F.Text = vbNullString Then Me.txt価格F.Text = CStr(gudt項目Data(9).mlngInitFrom)
-            If Me.txt価格T.Text = vbNullString Then Me.txt価格T.Text = CStr(gudt項目Data(9).mlngInitTo)
+            If Me.txt価格F.Text = vbNullString Then Me.txt価格F.Text = CStr(gudt項目Data(C_価格).mlngInitFrom)
+            If Me.txt価格T.Text = vbNullString Then Me.txt価格T.Text = CStr(gudt項目Data(C_価格).mlngInitTo)
             i変換_価格F = txt価格F.Text.Replace(",", "")
             i変換_価格T = txt価格T.Text.Replace(",", "")
 
             ' Item 9 holds the initial price bounds. If both typed bounds still equal them, no
             ' price condition is added. Equal bounds give an equality test, and with only the From
             ' box visible its value is matched exactly.
-            i価格F = gudt項目Data(9).mlngInitFrom
-            i価格T = gudt項目Data(9).mlngInitTo
+            i価格F = gudt項目Data(C_価格).mlngInitFrom
+            i価格T = gudt項目Data(C_価格).mlngInitTo
             ' The list price option filters on TEIKA, otherwise on UKINS.
             str価格項目 = IIf(rbn定価.Checked, "A.TEIKA", "A.UKINS").ToString
             If Me.txt価格F.Visible = True And Me.txt価格T.Visible = False Then
@@ -144,9 +143,8 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
 
         ' The report condition applies only when item 10's flag is 1. In range mode 0 to 9999
         ' means no filter, and in single mode 0 means no filter.
-        mintDbRecord = C_レポート
-        If gudt項目Data(mintDbRecord).mintFlag = 1 Then
-            If gudt項目Data(mintDbRecord).mintToTxtFlag = 1 Then
+        If gudt項目Data(C_レポート).mintFlag = C_有効 Then
+            If gudt項目Data(C_レポート).mintToTxtFlag = 1 Then
                 If CInt(Me.txtレポートF.Text) = 0 And CInt(Me.txtレポートT.Text) = 9999 Then
                 Else
                     mstrSQL_Where = mstrSQL_Where & "  AND  A.REPOT BETWEEN " & CInt(Me.txtレポートF.Text) & " AND " & CInt(Me.txtレポートT.Text)
@@ -181,7 +179,7 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
             ' The progress bar is set to a maximum of 100 and advanced in steps, 10 here and 40
             ' after counting.
             .mcntFPintPbar(0) = 100
-            .mcntFPintPbar(1) = C_レポート
+            .mcntFPintPbar(1) = 10
             Call .cntsubFP_Disp(6)
             .Refresh()
         End With
@@ -309,51 +307,51 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
         If mode = 0 Then
             Me.dgvBody.Visible = False
             '開始
-            Fkey(1) = True
+            Fkey(F終了) = True
             '戻る
-            Fkey(3) = True
+            Fkey(F中止) = True
 
-            Fkey(5) = False
-            Fkey(6) = False
+            Fkey(F全選択) = False
+            Fkey(F全解除) = False
 
             If mblnMultiSelect Then
                 '全選択
-                Fkey(7) = True
+                Fkey(F全対象) = True
                 '全解除
-                Fkey(8) = True
+                Fkey(F全対外) = True
             Else
                 '全選択
-                Fkey(7) = False
+                Fkey(F全対象) = False
                 '全解除
-                Fkey(8) = False
+                Fkey(F全対外) = False
             End If
             '全対外
-            Fkey(11) = True
+            Fkey(F検索) = True
             '選択
             If Me.dgvBody.RowCount > 0 Then Fkey(F選択) = True Else Fkey(F選択) = False
 
         Else
             Me.dgvBody.Visible = True
             '開始
-            Fkey(1) = True
+            Fkey(F終了) = True
             '戻る
-            Fkey(3) = True
-            Fkey(5) = False
-            Fkey(6) = False
+            Fkey(F中止) = True
+            Fkey(F全選択) = False
+            Fkey(F全解除) = False
 
             If mblnMultiSelect Then
                 '全選択
-                Fkey(7) = True
+                Fkey(F全対象) = True
                 '全解除
-                Fkey(8) = True
+                Fkey(F全対外) = True
             Else
                 '全選択
-                Fkey(7) = False
+                Fkey(F全対象) = False
                 '全解除
-                Fkey(8) = False
+                Fkey(F全対外) = False
             End If
             '対外選択
-            Fkey(11) = True
+            Fkey(F検索) = True
             '選択ボタン
             If Me.dgvBody.RowCount > 0 Then Fkey(F選択) = True Else Fkey(F選択) = False
         End If

@@ -357,7 +357,7 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
         ' so the right edge stays at 232.
         cboSender.SetBounds(Me.txtクラスF.Left, cboSender.Top, (intSaveClassLeft - Me.txtクラスF.Left) + cboSender.Size.Width, cboSender.Height)
         ' This shows at most 10 rows in the open list before it scrolls.
-        cboSender.MaxDropDownItems = C_レポート
+        cboSender.MaxDropDownItems = 10
     End Sub
 
     Private Sub cboクラスF_DropDownClose(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboクラスF.DropDownClosed
@@ -400,7 +400,7 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
         intSaveClassWidth = cboSender.Width
 
         cboSender.SetBounds(Me.txtクラスT.Left, cboSender.Top, (intSaveClassLeft - Me.txtクラスT.Left) + cboSender.Size.Width, cboSender.Height)
-        cboSender.MaxDropDownItems = C_レポート
+        cboSender.MaxDropDownItems = 10
     End Sub
 
     Private Sub cboクラスT_DropDownClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboクラスT.DropDownClosed
@@ -518,7 +518,7 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
         ' the text box to the combo plus the combo's own width, so the right edge does not
         ' move.
         cboSender.SetBounds(Me.txtメーカーF.Left, cboSender.Top, (intSaveMakerLeft - Me.txtメーカーF.Left) + cboSender.Size.Width, cboSender.Height)
-        cboSender.MaxDropDownItems = C_レポート
+        cboSender.MaxDropDownItems = 10
     End Sub
 
     Private Sub cboメーカーF_DropDownClose(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboメーカーF.DropDownClosed
@@ -553,7 +553,7 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
 
         ' cboSender.Width is the same value as the Size.Width used by the F combo.
         cboSender.SetBounds(Me.txtメーカーT.Left, cboSender.Top, (intSaveMakerLeft - Me.txtメーカーT.Left) + cboSender.Width, cboSender.Height)
-        cboSender.MaxDropDownItems = C_レポート
+        cboSender.MaxDropDownItems = 10
     End Sub
 
     Private Sub cboメーカーT_DropDownClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboメーカーT.DropDownClosed
