@@ -121,7 +121,7 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
         '店舗名の表示
         '--------------------------------------------------
         Dim blnFind As Boolean      '該当レコードあり時=True
-        Dim wstrTenpoCD As Integer  '店舗CD
+        Dim wintTenpoCD As Integer  '店舗CD
 
         ' An empty store keeps focus here, so the field cannot be left blank, and the old name
         ' label stays as it was.
@@ -132,7 +132,7 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
 
         ' Val does not throw: text with no leading digits gives 0, which is then looked up like
         ' any other code.
-        wstrTenpoCD = Val(Me.txt店舗.Text)
+        wintTenpoCD = Val(Me.txt店舗.Text)
 
         '店舗クラスにセット＆データを取得
         With gobjTENPO
@@ -140,14 +140,14 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
             ' before each search.
             ReDim .mudtTENPO(0)
             .mudtTENPO(0).mintKAISYA = gintIni会社
-            .mudtTENPO(0).mintCD = wstrTenpoCD
+            .mudtTENPO(0).mintCD = wintTenpoCD
             blnFind = gobjTENPO.fnc店舗_get()
             If blnFind = True Then
                 '店舗名の表示
                 Me.lbl店舗名.Text = .mudtTENPO(0).mstrNM
             Else
                 '店舗マスター未登録の旨表示
-                Me.lbl店舗名.Text = Format(wstrTenpoCD, "####0") & " は未登録です。"
+                Me.lbl店舗名.Text = Format(wintTenpoCD, "####0") & " は未登録です。"
             End If
         End With
 

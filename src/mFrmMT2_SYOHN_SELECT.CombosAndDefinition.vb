@@ -104,7 +104,7 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
     End Sub
 
     ''' <summary>仕入先FROM LostFocus処理</summary>
-    Private Sub txtSiire_To_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtSiire_CD.LostFocus
+    Private Sub txtSiire_CD_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtSiire_CD.LostFocus
 
         Dim lngChkValue As Integer
 
@@ -130,9 +130,9 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
                     .mintKAISYA = gintIni会社
                     .mintCD = lngChkValue
 
-                    Dim strNm As Boolean = gobjSIIRE.fnc仕入先_get()
+                    Dim blnFind As Boolean = gobjSIIRE.fnc仕入先_get()
 
-                    If strNm Then
+                    If blnFind Then
                         lblSiire_NM.Text = .mstrNM
                     Else
                         ' An unknown code clears the name, but the entered code is kept.
@@ -300,9 +300,8 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
         End If
 
         '検索方法
-        Dim strData1() As String
-        strData1 = Split(mXml画面定義.Xml検索方法, ",")
-        Call subラジオボタン定義変換処理(strData1, C_検索方法)
+        strData = Split(mXml画面定義.Xml検索方法, ",")
+        Call subラジオボタン定義変換処理(strData, C_検索方法)
 
         'レポート
         If mXml画面定義.Xmlレポート = Nothing Then
@@ -323,8 +322,7 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
 
     End Sub
 
-    Private Sub subラジオボタン定義変換処理(ByVal strData() As String, ByVal intI As Integer)
-        Dim i As Integer = intI
+    Private Sub subラジオボタン定義変換処理(ByVal strData() As String, ByVal i As Integer)
         ' Same layout rule as the items: field 0 is skipped, and indexes 1 to 18 must all be
         ' present once there is more than one field.
         If strData.Length > 1 Then
@@ -357,8 +355,7 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
         End If
 
     End Sub
-    Private Sub sub各項目定義変換処理(ByVal strData() As String, ByVal intI As Integer)
-        Dim i As Integer = intI
+    Private Sub sub各項目定義変換処理(ByVal strData() As String, ByVal i As Integer)
         ' Field 0 is skipped. A definition with more than one field needs at least 19 (indexes 0
         ' to 18), or indexing throws. An empty entry splits to one field, so the item is switched
         ' off with flag 0.

@@ -72,7 +72,7 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
     ''' Closes the connection handed in through CommDB, so the caller cannot keep using that
     ''' connection once this dialog closes. The gblnDBOpen check skips this when no session is open.
     ''' </summary>
-    Private Sub mFrmSYOHN_SELECT_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub mfrm_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' psb共通終了 runs before Close so it still has an open connection.
         If gblnDBOpen Then
             ''クローズ文生成

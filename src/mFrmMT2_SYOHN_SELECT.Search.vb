@@ -432,11 +432,11 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
     ''' <remarks></remarks>
     Private Function fcGet_Exec() As Boolean
         Dim row As DataRow
-        Dim mdecRecord As Decimal = 0
-        Dim mintDgvData As Integer
+        Dim decRecord As Decimal = 0
+        Dim intDgvData As Integer
         Dim strWk_List As String
         Dim strWk_List_PRE As String
-        Dim mblnWk_FLG As Boolean
+        Dim blnWk_FLG As Boolean
 
         fcGet_Exec = False
 
@@ -453,12 +453,12 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
         If gobjSYOHN.fncSQL_DataTable_EXEC(mstrSQL) Then
             Me.mDBTable = gobjSYOHN.mDBTable
             Me.dgvBody.Visible = False
-            mdecRecord = Me.mDBTable.Rows.Count
+            decRecord = Me.mDBTable.Rows.Count
             ' This is the number of rows that fit without scrolling, for example (400 - 25) / 25 =
             ' 15. When there are more rows, the price columns narrow from 65 to 60.
-            mintDgvData = (Me.dgvBody.Height - Me.dgvBody.ColumnHeadersHeight) / Me.dgvBody.RowTemplate.Height
+            intDgvData = (Me.dgvBody.Height - Me.dgvBody.ColumnHeadersHeight) / Me.dgvBody.RowTemplate.Height
 
-            If mdecRecord <= mintDgvData Then
+            If decRecord <= intDgvData Then
                 Me.dgvBody.Columns("DKIN").Width = 65
                 Me.dgvBody.Columns("UKIN").Width = 65
                 Me.dgvBody.Columns("TEIKA").Width = 65
@@ -531,13 +531,13 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
 
             strWk_List_PRE = ""
             strWk_List = ""
-            mblnWk_FLG = True
+            blnWk_FLG = True
             ' Repeated values are blanked for display only. HINBAN is blanked when it equals the
             ' previous row's, and COLORNM is blanked only while HINBAN repeats and the colour also
             ' repeats. Rows (A,Red),(A,Red),(A,Blue),(B,Red) show as A Red / "" "" / "" Blue / B
             ' Red. This depends on the ORDER BY above.
             For Each row In mDBTable.Rows
-                If mblnWk_FLG = False Then
+                If blnWk_FLG = False Then
                     If strWk_List = CStr(row.Item("HINBAN")) Then
                         strWk_List = row.Item("HINBAN")
                         row.Item("HINBAN") = ""
@@ -557,7 +557,7 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
                     strWk_List = row.Item("HINBAN")
                     strWk_List_PRE = row.Item("COLORNM")
                 End If
-                mblnWk_FLG = False
+                blnWk_FLG = False
             Next
 
             Me.dgvBody.DataSource = mDBTable
@@ -578,7 +578,7 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub dgvbody_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvBody.CellDoubleClick
+    Private Sub dgvBody_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvBody.CellDoubleClick
         ' The selection is recorded first. Single-select mode then closes with success, while
         ' multi-select mode stays open for more picks.
         Call subOutData_Set()
@@ -604,7 +604,7 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub dgvSIRKRT_CellContentClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvBody.CellContentClick
+    Private Sub dgvBody_CellContentClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvBody.CellContentClick
         ' Only a click on column 0's content records the selection.
         If e.ColumnIndex = 0 Then
             Call subOutData_Set()

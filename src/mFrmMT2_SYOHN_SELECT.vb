@@ -171,7 +171,6 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
 
     Sub subGetTenpoNM()
 
-        Dim strSearch As String = ""
         'TENPO PrimaryKey
         Dim dcTENPO_Key(0) As DataColumn
 
@@ -220,19 +219,13 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
     End Sub
 
     Private Sub subメモ設定(ByVal intTag As Integer)
-        Dim intIまと As Integer = 0         'Index調整用
-
-        'Tag値に合わせる為の調整
-        intIまと = intTag
-
         ' gudt項目Data must already be loaded and must cover every Tag value in use. Otherwise
         ' this indexing throws.
-        Me.lblMemo1.Text = gudt項目Data(intIまと).mstrMemo1
+        Me.lblMemo1.Text = gudt項目Data(intTag).mstrMemo1
     End Sub
 
     Private Sub subGetBumonNM()
 
-        Dim strSearch As String = ""
         'BUMON PrimaryKey
         Dim dcBUMON_Key(0) As DataColumn
 
@@ -256,7 +249,6 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
 
     Private Sub subGetMakerNM()
 
-        Dim strSearch As String = ""
         'MAKER PrimaryKey
         Dim dcMaker_Key(0) As DataColumn
 
@@ -280,7 +272,6 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
 
     Private Sub subGetClassNM()
 
-        Dim strSearch As String = ""
         'CLASS PrimaryKey
         Dim dcClass_Key(0) As DataColumn
 
@@ -304,7 +295,6 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
 
     Private Sub subGetsiireNM()
 
-        Dim strSearch As String = ""
         'SIIRE PrimaryKey
         Dim dcSiire_Key(0) As DataColumn
 
@@ -376,7 +366,7 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
         ' the combo listing the rows in the table's own row order, which holds because
         ' SubCboBox_Sort rebuilds the table in sorted order instead of leaving a sort on the
         ' bound view. It also needs SelectedIndex to be 0 or more.
-        Dim strSelRow As DataRow = gdtbClass.Rows.Item(cboクラスF.SelectedIndex)
+        Dim drSelRow As DataRow = gdtbClass.Rows.Item(cboクラスF.SelectedIndex)
         Dim cboSender As ComboBox = Me.cboクラスF
 
         ' With the list open, restore the bounds saved at its DropDown before writing the code,
@@ -387,8 +377,8 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
 
         ' The "####0" format drops leading zeros but keeps a single digit for zero: 7 becomes
         ' "7" and 0 becomes "0".
-        Me.txtクラスF.Text = Format(CLng(strSelRow.Item("CD")), "####0")
-        Me.lblクラス名F.Text = strSelRow.Item("NM").ToString
+        Me.txtクラスF.Text = Format(CLng(drSelRow.Item("CD")), "####0")
+        Me.lblクラス名F.Text = drSelRow.Item("NM").ToString
 
         Me.SelectNextControl(Me.txtクラスF, True, True, True, True)
     End Sub
@@ -413,14 +403,14 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
     End Sub
 
     Private Sub cboクラスT_SelectionChangeCommited(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboクラスT.SelectionChangeCommitted
-        Dim strSelRow As DataRow = gdtbClass.Rows.Item(cboクラスT.SelectedIndex)
+        Dim drSelRow As DataRow = gdtbClass.Rows.Item(cboクラスT.SelectedIndex)
         Dim cboSender As ComboBox = Me.cboクラスT
 
         If cboSender.DroppedDown Then cboSender.SetBounds(intSaveClassLeft, cboSender.Top, intSaveClassWidth, cboSender.Height)
         cboSender.Refresh()
 
-        Me.txtクラスT.Text = Format(CInt(strSelRow.Item("CD")), "####0")
-        Me.lblクラス名T.Text = strSelRow.Item("NM").ToString
+        Me.txtクラスT.Text = Format(CInt(drSelRow.Item("CD")), "####0")
+        Me.lblクラス名T.Text = drSelRow.Item("NM").ToString
 
         Me.SelectNextControl(Me.txtクラスT, True, True, True, True)
     End Sub
@@ -533,14 +523,14 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
     Private Sub cboメーカーF_SelectionChangeCommited(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboメーカーF.SelectionChangeCommitted
         ' As with the class list, SelectedIndex must line up with the row order of
         ' gdtbMaker.Rows.
-        Dim strSelRow As DataRow = gdtbMaker.Rows.Item(cboメーカーF.SelectedIndex)
+        Dim drSelRow As DataRow = gdtbMaker.Rows.Item(cboメーカーF.SelectedIndex)
         Dim cboSender As ComboBox = Me.cboメーカーF
 
         If cboSender.DroppedDown Then cboSender.SetBounds(intSaveMakerLeft, cboSender.Top, intSaveMakerWidth, cboSender.Height)
         cboSender.Refresh()
 
-        Me.txtメーカーF.Text = Format(CLng(strSelRow.Item("CD")), "####0")
-        Me.lblメーカー名F.Text = strSelRow.Item("NM").ToString
+        Me.txtメーカーF.Text = Format(CLng(drSelRow.Item("CD")), "####0")
+        Me.lblメーカー名F.Text = drSelRow.Item("NM").ToString
 
         Me.SelectNextControl(Me.txtメーカーF, True, True, True, True)
     End Sub
