@@ -69,7 +69,7 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
             If .mblnOutFlag = True Then
                 '子画面で[OK]が押された時
 
-                Select Case (.mintInMaster)
+                Select Case .mintInMaster
                     Case 3                      '店舗マスター
                         ' The store goes straight to the text box and label; department, maker and
                         ' class are only stored in fields.

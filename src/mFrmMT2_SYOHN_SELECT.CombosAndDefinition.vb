@@ -31,7 +31,7 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
         lblメーカー名T.Text = objDr("NM").ToString()
 
         'メーカーから次項目（仕入FROM)へ
-        Call Me.SelectNextControl(CType(txtメーカーT, Control), True, True, True, True)
+        Call Me.SelectNextControl(txtメーカーT, True, True, True, True)
 
     End Sub
 
@@ -76,7 +76,7 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
         End With
 
         '仕入コンボが表示されなくなり、TOのテキストボックスを表示・入力できるようにする
-        Call Me.SelectNextControl(CType(txtSiire_CD, Control), True, True, True, True)
+        Call Me.SelectNextControl(txtSiire_CD, True, True, True, True)
 
     End Sub
 
@@ -99,7 +99,7 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
         lblSiire_NM.Text = objDr("NM").ToString()
 
         '仕入FROM→仕入TOへ
-        Call Me.SelectNextControl(CType(txtSiire_CD, Control), True, True, True, True)
+        Call Me.SelectNextControl(txtSiire_CD, True, True, True, True)
 
     End Sub
 
@@ -188,7 +188,7 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
         End With
 
         '店舗コンボが表示されなくなり、店舗ブランク・テキストボックスを表示・入力できるようにする
-        Call Me.SelectNextControl(CType(txt店舗, Control), True, True, True, True)
+        Call Me.SelectNextControl(txt店舗, True, True, True, True)
 
     End Sub
 
@@ -209,7 +209,7 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
         txt店舗.Text = Format(CLng(objDr("CD")), "####0")
         lbl店舗名.Text = objDr("NM").ToString()
         '店舗ブランクから処理区分へ
-        Call Me.SelectNextControl(CType(txt店舗, Control), True, True, True, True)
+        Call Me.SelectNextControl(txt店舗, True, True, True, True)
 
     End Sub
 
@@ -327,23 +327,23 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
         ' present once there is more than one field.
         If strData.Length > 1 Then
             gudtラジオボタン項目Data(i).mintFlag = CInt(strData(1))
-            gudtラジオボタン項目Data(i).mstrGbxNm = CStr(strData(2))
+            gudtラジオボタン項目Data(i).mstrGbxNm = strData(2)
 
             gudtラジオボタン項目Data(i).mintRbnFlag1 = CInt(strData(3))
-            gudtラジオボタン項目Data(i).mstrSumNm1 = CStr(strData(4))
-            gudtラジオボタン項目Data(i).mstrRbnNm1 = CStr(strData(5))
+            gudtラジオボタン項目Data(i).mstrSumNm1 = strData(4)
+            gudtラジオボタン項目Data(i).mstrRbnNm1 = strData(5)
 
             gudtラジオボタン項目Data(i).mintRbnFlag2 = CInt(strData(6))
-            gudtラジオボタン項目Data(i).mstrSumNm2 = CStr(strData(7))
-            gudtラジオボタン項目Data(i).mstrRbnNm2 = CStr(strData(8))
+            gudtラジオボタン項目Data(i).mstrSumNm2 = strData(7)
+            gudtラジオボタン項目Data(i).mstrRbnNm2 = strData(8)
 
             gudtラジオボタン項目Data(i).mintRbnFlag3 = CInt(strData(9))
-            gudtラジオボタン項目Data(i).mstrSumNm3 = CStr(strData(10))
-            gudtラジオボタン項目Data(i).mstrRbnNm3 = CStr(strData(11))
+            gudtラジオボタン項目Data(i).mstrSumNm3 = strData(10)
+            gudtラジオボタン項目Data(i).mstrRbnNm3 = strData(11)
 
             gudtラジオボタン項目Data(i).mintRbnFlag4 = CInt(strData(12))
-            gudtラジオボタン項目Data(i).mstrSumNm4 = CStr(strData(13))
-            gudtラジオボタン項目Data(i).mstrRbnNm4 = CStr(strData(14))
+            gudtラジオボタン項目Data(i).mstrSumNm4 = strData(13)
+            gudtラジオボタン項目Data(i).mstrRbnNm4 = strData(14)
 
             gudtラジオボタン項目Data(i).mintLocationX = CInt(strData(15))
             gudtラジオボタン項目Data(i).mintLocationY = CInt(strData(16))
@@ -360,7 +360,7 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
         ' to 18), or indexing throws. An empty entry splits to one field, so the item is switched
         ' off with flag 0.
         If strData.Length > 1 Then
-            gudt項目Data(i).mstrName = CStr(strData(1))
+            gudt項目Data(i).mstrName = strData(1)
             gudt項目Data(i).mintFlag = CInt(strData(2))
             gudt項目Data(i).mintKey = CInt(strData(3))
             gudt項目Data(i).mintPosX = CInt(strData(4))
@@ -370,14 +370,14 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
             gudt項目Data(i).mintHome = CInt(strData(8))
             gudt項目Data(i).mintOrder = CInt(strData(9))
             gudt項目Data(i).mintNoteFlag = CInt(strData(10))
-            gudt項目Data(i).mstrNoteContents = CStr(strData(11))
+            gudt項目Data(i).mstrNoteContents = strData(11)
             gudt項目Data(i).mintToTxtFlag = CInt(strData(12))
             gudt項目Data(i).mlngInitFrom = CLng(strData(13))
             gudt項目Data(i).mlngInitTo = CLng(strData(14))
             gudt項目Data(i).mintNnsMaxByte = CInt(strData(15))
             gudt項目Data(i).mintCopyFlag = CInt(strData(16))
-            gudt項目Data(i).mstrMemo1 = CStr(strData(17))
-            gudt項目Data(i).mstrMemo2 = CStr(strData(18))
+            gudt項目Data(i).mstrMemo1 = strData(17)
+            gudt項目Data(i).mstrMemo2 = strData(18)
         Else
             gudt項目Data(i).mintFlag = 0
         End If

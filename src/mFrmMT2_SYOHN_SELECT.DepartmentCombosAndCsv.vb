@@ -59,8 +59,8 @@ Partial Public Class mFrmMT2_SYOHN_SELECT			'フォームを定義
     ' the gap. For example, a combo at Left 200 and Width 150 with the box at Left 120 becomes
     ' Left 120 and Width 230.
     objCbo.SetBounds(txt部門F.Left, objCbo.Top, _
-     CType(intSaveBumonLeft - txt部門F.Left, Integer) + _
-     CType(objCbo.Size.Width, Integer), objCbo.Height)
+     intSaveBumonLeft - txt部門F.Left + _
+     objCbo.Size.Width, objCbo.Height)
     ' Show at most 10 items before the list scrolls.
     objCbo.MaxDropDownItems = 10
 
@@ -91,8 +91,8 @@ Partial Public Class mFrmMT2_SYOHN_SELECT			'フォームを定義
     intSaveBumonLeft = objCbo.Left
     intSaveBumonWidth = objCbo.Width
     objCbo.SetBounds(txt部門T.Left, objCbo.Top, _
-     CType(intSaveBumonLeft - txt部門T.Left, Integer) + _
-     CType(objCbo.Size.Width, Integer), objCbo.Height)
+     intSaveBumonLeft - txt部門T.Left + _
+     objCbo.Size.Width, objCbo.Height)
     objCbo.MaxDropDownItems = 10
 
     objCbo = Nothing
@@ -118,7 +118,7 @@ Partial Public Class mFrmMT2_SYOHN_SELECT			'フォームを定義
     Dim drCurrent As DataRow
     ' SelectedIndex is used directly as the row index. The list must show the rows of gdtbBumon in
     ' the same order.
-    drCurrent = CType(gdtbBumon.Rows(cbo部門F.SelectedIndex), DataRow)
+    drCurrent = gdtbBumon.Rows(cbo部門F.SelectedIndex)
     '部門コンボボックスの左端位置・サイズを、関連項目の左位置に戻し設定
     With cbo部門F
       ' With the list open, put back the bounds saved at its DropDown: committing a choice must
@@ -139,7 +139,7 @@ Partial Public Class mFrmMT2_SYOHN_SELECT			'フォームを定義
     Dim drCurrent As DataRow
     ' SelectedIndex is used directly as the row index. The list must show the rows of gdtbBumon in
     ' the same order.
-    drCurrent = CType(gdtbBumon.Rows(cbo部門T.SelectedIndex), DataRow)
+    drCurrent = gdtbBumon.Rows(cbo部門T.SelectedIndex)
     '部門コンボボックスの左端位置・サイズを、関連項目の左位置に戻し設定
     With cbo部門T
       If .DroppedDown Then .SetBounds(intSaveBumonLeft, .Top, intSaveBumonWidth, .Height)

@@ -28,7 +28,7 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
                 Call Me.Close()
                 Exit Sub
             Else
-                gcnnMate = (gobjCommDB.mcnnMate)
+                gcnnMate = gobjCommDB.mcnnMate
                 gblnDBOpen = True
             End If
         Else
@@ -55,19 +55,19 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
         gobjSIIRE.mobjcommDB = gobjCommDB
         gobjSNAME.mobjcommDB = gobjCommDB
 
-        gobjSYOHN.mobjcommDB.mstrLOG_Path = (gobjCommDB.mstrLOG_Path)
-        gobjTENPO.mobjcommDB.mstrLOG_Path = (gobjCommDB.mstrLOG_Path)
-        gobjBUMON.mobjcommDB.mstrLOG_Path = (gobjCommDB.mstrLOG_Path)
-        gobjMAKER.mobjcommDB.mstrLOG_Path = (gobjCommDB.mstrLOG_Path)
-        gobjCLASS.mobjcommDB.mstrLOG_Path = (gobjCommDB.mstrLOG_Path)
-        gobjSIIRE.mobjcommDB.mstrLOG_Path = (gobjCommDB.mstrLOG_Path)
+        gobjSYOHN.mobjcommDB.mstrLOG_Path = gobjCommDB.mstrLOG_Path
+        gobjTENPO.mobjcommDB.mstrLOG_Path = gobjCommDB.mstrLOG_Path
+        gobjBUMON.mobjcommDB.mstrLOG_Path = gobjCommDB.mstrLOG_Path
+        gobjMAKER.mobjcommDB.mstrLOG_Path = gobjCommDB.mstrLOG_Path
+        gobjCLASS.mobjcommDB.mstrLOG_Path = gobjCommDB.mstrLOG_Path
+        gobjSIIRE.mobjcommDB.mstrLOG_Path = gobjCommDB.mstrLOG_Path
 
-        gobjSYOHN.mobjcommDB.mstrMs_Log = (gobjCommDB.mstrMs_Log)
-        gobjTENPO.mobjcommDB.mstrMs_Log = (gobjCommDB.mstrMs_Log)
-        gobjBUMON.mobjcommDB.mstrMs_Log = (gobjCommDB.mstrMs_Log)
-        gobjMAKER.mobjcommDB.mstrMs_Log = (gobjCommDB.mstrMs_Log)
-        gobjCLASS.mobjcommDB.mstrMs_Log = (gobjCommDB.mstrMs_Log)
-        gobjSIIRE.mobjcommDB.mstrMs_Log = (gobjCommDB.mstrMs_Log)
+        gobjSYOHN.mobjcommDB.mstrMs_Log = gobjCommDB.mstrMs_Log
+        gobjTENPO.mobjcommDB.mstrMs_Log = gobjCommDB.mstrMs_Log
+        gobjBUMON.mobjcommDB.mstrMs_Log = gobjCommDB.mstrMs_Log
+        gobjMAKER.mobjcommDB.mstrMs_Log = gobjCommDB.mstrMs_Log
+        gobjCLASS.mobjcommDB.mstrMs_Log = gobjCommDB.mstrMs_Log
+        gobjSIIRE.mobjcommDB.mstrMs_Log = gobjCommDB.mstrMs_Log
 
         gobjCommDB.pfcGetSysdate()
         gintSTART_Date = gobjCommDB.mintSYSDATE
