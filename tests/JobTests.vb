@@ -3,13 +3,13 @@ Imports System.Reflection
 Imports NUnit.Framework
 Imports frmMT2_SYOHN_SELECT
 
-''' <summary>One test for each job of the dialog (../shared/JOBS.md), through the dialog as a caller shows it.</summary>
+''' <summary>One test for each job of the dialog, through the dialog as a caller shows it.</summary>
 <TestFixture>
 Public Class JobTests
     Inherits DialogTest
 
     <Test>
-    Public Sub Job01_OpensOnItsOwn_RowsListsAndKeyBar()
+    Public Sub OpensOnItsOwn_RowsListsAndKeyBar()
         subExec("UPDATE TENPO SET NM = CASE CD WHEN 1 THEN 'Ｂ店' ELSE 'Ａ店' END WHERE KAISYA = 1")
         subSwitch(101, 1)   ' stores by name
         fncOpen(blnMulti:=True)
@@ -40,7 +40,7 @@ Public Class JobTests
     End Sub
 
     <Test>
-    Public Sub Job02_OpensWithCallersConnection_AndLeavesItOpen()
+    Public Sub OpensWithCallersConnection_AndLeavesItOpen()
         Dim objCommDB As clsCommDB.mclsCommDB = fncCallerCommDB()
         fncOpen(objCommDB:=objCommDB)
 
@@ -55,7 +55,7 @@ Public Class JobTests
     End Sub
 
     <Test>
-    Public Sub Job03_SearchByConditions_ListsRowsWithNames()
+    Public Sub SearchByConditions_ListsRowsWithNames()
         subSyohn(4900000000011, "シャツ白S", intMAKER:=100, intCOLONO:=1, intSIZENO:=1)
         subSyohn(4900000000028, "シャツ白M", intMAKER:=100, intCOLONO:=1, intSIZENO:=2)
         subSyohn(4900000000035, "ブラウス", intMAKER:=200, strHINBAN:="B-100")
@@ -72,7 +72,7 @@ Public Class JobTests
     End Sub
 
     <Test>
-    Public Sub Job04_PickOne_ReturnsTheRowAndCloses()
+    Public Sub PickOne_ReturnsTheRowAndCloses()
         subSyohn(4900000000011, "シャツ白S", decUKIN:=2500)
         subSyohn(4900000000028, "シャツ白M", intSIZENO:=2, decUKIN:=2600)
         subSyohn(4900000000035, "ブラウス", strHINBAN:="B-100")
@@ -92,7 +92,7 @@ Public Class JobTests
     End Sub
 
     <Test>
-    Public Sub Job05_PickSeveral_ReturnsTheTickedRows()
+    Public Sub PickSeveral_ReturnsTheTickedRows()
         subSyohn(4900000000011, "シャツ白S")
         subSyohn(4900000000028, "シャツ白M", intSIZENO:=2)
         subSyohn(4900000000035, "ブラウス", intMAKER:=200, strHINBAN:="B-100")
@@ -112,7 +112,7 @@ Public Class JobTests
     End Sub
 
     <Test>
-    Public Sub Job06_F3HidesTheList_F1LeavesWithNothing()
+    Public Sub F3HidesTheList_F1LeavesWithNothing()
         subSyohn(4900000000011, "シャツ白S")
         fncOpen()
         fncSearch()
@@ -126,7 +126,7 @@ Public Class JobTests
     End Sub
 
     <Test>
-    Public Sub Job07_CodeTypedAndLeft_ShowsItsName()
+    Public Sub CodeTypedAndLeft_ShowsItsName()
         fncOpen()
         subType(frm.txt店舗, "1", frm.txt部門F)
         Assert.That(frm.lbl店舗名.Text, [Is].EqualTo("本店"))
@@ -141,7 +141,7 @@ Public Class JobTests
     End Sub
 
     <Test>
-    Public Sub Job08_DropDownFillsCodeAndName()
+    Public Sub DropDownFillsCodeAndName()
         fncOpen()
         Dim miCommitted As MethodInfo = GetType(ComboBox).GetMethod("OnSelectionChangeCommitted", BindingFlags.NonPublic Or BindingFlags.Instance)
         Dim rctBumonF As Rectangle = frm.cbo部門F.Bounds
@@ -156,7 +156,7 @@ Public Class JobTests
     End Sub
 
     <Test>
-    Public Sub Job09_HomeAndEnd_OpenTheLookupAndWriteBackThePick()
+    Public Sub HomeAndEnd_OpenTheLookupAndWriteBackThePick()
         subSwitch(105, 1)   ' suppliers by name
         fncOpen()
         mquePick.Enqueue(2)
@@ -185,7 +185,7 @@ Public Class JobTests
     End Sub
 
     <Test>
-    Public Sub Job10_FocusOnAConditionShowsItsHelpLine()
+    Public Sub FocusOnAConditionShowsItsHelpLine()
         fncOpen()
         frm.txt部門T.Focus()
         Assert.That(frm.lblMemo1.Text, [Is].EqualTo("部門コードの範囲を入力してください。（Home:部門一覧　End:分類から選択）"))
@@ -194,7 +194,7 @@ Public Class JobTests
     End Sub
 
     <Test>
-    Public Sub Job11_DefinitionThatDoesNotParse_ShowsMessageAndCloses()
+    Public Sub DefinitionThatDoesNotParse_ShowsMessageAndCloses()
         Dim objCommDB As clsCommDB.mclsCommDB = fncCallerCommDB()
         objCommDB.mstrPATH = Path.Combine(Path.GetTempPath(), "MT2_SYOHN_SELECT_bad")
         Directory.CreateDirectory(Path.Combine(objCommDB.mstrPATH, "INI"))
@@ -207,7 +207,7 @@ Public Class JobTests
     End Sub
 
     <Test>
-    Public Sub Job12_StoreLock_HidesTheStoreRowAndSearchesStore0()
+    Public Sub StoreLock_HidesTheStoreRowAndSearchesStore0()
         subSyohn(4900000000011, "全店の品", intTENPO:=0)
         subSyohn(4900000000028, "本店の品", intTENPO:=1)
         Dim objCommDB As clsCommDB.mclsCommDB = fncCallerCommDB()
