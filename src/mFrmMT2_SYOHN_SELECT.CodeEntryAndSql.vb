@@ -78,8 +78,6 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
                         '次のコントロールにフォーカスを移す
                         Me.SelectNextControl(Me.ActiveControl, True, True, True, True)
                     Case 5                      '部門マスター
-                        ' The pattern ends in 0, so code 0 shows as "0" rather than an empty
-                        ' string.
                         mstrBumon = Format(.mlngOutCD, "###0")
                         mstrBumonNm = gFrmMs_Get.mstrOutNM
                         '次のコントロールにフォーカスを移す
@@ -97,8 +95,6 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
                         '次のコントロールにフォーカスを移す
                         Me.SelectNextControl(Me.ActiveControl, True, True, True, True)
                     Case 8
-                        ' CType to Integer throws an OverflowException if the returned Long is
-                        ' outside the Integer range.
                         mintSiire_CD = CType(.mlngOutCD, Integer)
                         mstrSiire_NM = gFrmMs_Get.mstrOutNM
                         '次のコントロールにフォーカスを移す
@@ -191,9 +187,8 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
         'TToに値をコピーする
         If Me.txt部門T.Visible = True Then
             ' Copy the start into the end only when the start is above 0, copying is on for row 2,
-            ' and the end still holds its initial value. Example: mlngInitTo 9999, end shows 9999,
-            ' start 12 gives end 12; once the user has typed another end, it is left alone. Not while
-            ' a lookup is open: End holds the 分類 code in the start until a department is picked.
+            ' and the end still holds its initial value. Not while a lookup is open: End holds the
+            ' 分類 code in the start until a department is picked.
             If fncCheck_CLng(Me.txt部門F.Text) > 0 AndAlso Not gFrmMs_Get.Visible _
             AndAlso Me.gudt項目Data(C_部門).mintCopyFlag = 1 _
             AndAlso Me.gudt項目Data(C_部門).mlngInitTo = fncCheck_CLng(Me.txt部門T.Text) Then
@@ -255,7 +250,6 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
             Exit Sub
         End If
 
-        ' Up to 9 digits, which always fits in Integer (999,999,999 is below 2,147,483,647).
         wintMaker = CInt(Mid(Me.txtメーカーF.Text, 1, 9))
 
         '商品クラスにセット＆データを取得
@@ -402,8 +396,6 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
     ''' </summary>
     Private Sub txt登録日付F_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt登録日付F.LostFocus
         If Me.txt登録日付T.Visible = True Then
-            ' Row 5 of gudt項目Data holds the copy settings for the registration date; rows 2, 3, 4
-            ' and 9 serve department, maker, class and price.
             If fncCheck_CLng(Me.txt登録日付F.Text) > 0 _
             AndAlso Me.gudt項目Data(C_登録日付).mintCopyFlag = 1 _
             AndAlso Me.gudt項目Data(C_登録日付).mlngInitTo = fncCheck_CLng(Me.txt登録日付T.Text) Then

@@ -169,8 +169,7 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
             intSaveTenpoLeft = .Left
             intSaveTenpoWidth = .Width
             ' The left edge moves to the code box and the width grows by the same amount, so the
-            ' right edge stays put. For example, Left 200, Width 150 and box Left 80 give Left 80,
-            ' Width 270, and the right edge stays at 350.
+            ' right edge stays put.
             .SetBounds(txt店舗.Left, .Top, intSaveTenpoLeft - txt店舗.Left + .Width, .Height)
             .MaxDropDownItems = 10
         End With
@@ -222,8 +221,6 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
         Dim sr As StreamReader = New StreamReader(mstrXml画面定義_File, Shift_JIS)
         Try
 
-            ' serializer, Shift_JIS and mstr画面定義_File must already be set, because all three are
-            ' used here without being created.
             mXml画面定義 = CType(serializer.Deserialize(sr), XmlData)
             sr.Close()
             ' The XML must first be converted into the item arrays, because the screen setup that

@@ -22,15 +22,9 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
 
     Private mconCONTROL As New Control
     Public mbln初期表示 As Boolean = False
-    ''' <summary>
-    ''' The upper bound is 12, so there are 13 slots, indexes 0 to 12.
-    ''' </summary>
     Private cntTextBox(12) As TextBox
     Private mDBTable As New DataTable
     Private mDBTableOut As New DataTable
-    ''' <summary>
-    ''' This holds 25 flags, indexes 0 to 24.
-    ''' </summary>
     Private Fkey(24) As Boolean
     Private mstr画面定義_File As String = "\INI\MT2_SYOHN_SELECT.xml"
     Private Shift_JIS As System.Text.Encoding = System.Text.Encoding.GetEncoding("Shift_JIS")
@@ -40,8 +34,7 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
     Private mintMax_項目 As Integer = 24
     ''' <summary>
     ''' Field initializers run in declaration order, so mintMax_項目 must stay declared above this
-    ''' line. The bound 24 gives 25 elements, indexes 0 to 24, and changing mintMax_項目 later does
-    ''' not resize the array.
+    ''' line. Changing mintMax_項目 later does not resize the array.
     ''' </summary>
     Public gudt項目Data(mintMax_項目) As 項目
     ''' <summary>
@@ -69,8 +62,8 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
     End Sub
 
     ''' <summary>
-    ''' Closes the connection handed in through CommDB, so the caller cannot keep using that
-    ''' connection once this dialog closes. The gblnDBOpen check skips this when no session is open.
+    ''' Closes the connection only when this dialog opened it (gblnDBOpen); one handed in through
+    ''' CommDB stays open for the caller.
     ''' </summary>
     Private Sub mfrm_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' psb共通終了 runs before Close so it still has an open connection.

@@ -56,8 +56,7 @@ Partial Public Class mFrmMT2_SYOHN_SELECT			'フォームを定義
     intSaveBumonLeft = objCbo.Left
     intSaveBumonWidth = objCbo.Width
     ' Widen the list leftward so it starts at the code box. It keeps its right edge and grows by
-    ' the gap. For example, a combo at Left 200 and Width 150 with the box at Left 120 becomes
-    ' Left 120 and Width 230.
+    ' the gap.
     objCbo.SetBounds(txt部門F.Left, objCbo.Top, _
      intSaveBumonLeft - txt部門F.Left + _
      objCbo.Size.Width, objCbo.Height)
@@ -286,7 +285,7 @@ Partial Public Class mFrmMT2_SYOHN_SELECT			'フォームを定義
       strCSVLine = ""
       For inti = 0 To intColumns - 1
         ' Each value is quoted, its quotes doubled, and followed by a comma, so every line ends
-        ' with a trailing comma. For example, 1 and A"B give "1","A""B",. A DBNull value gives "".
+        ' with a trailing comma.
         strCSVLine &= """" & row(inti).ToString.Replace("""", """""") & ""","
       Next inti
       If gobjCommDB.pfcCSV_Write_Item(mstrPGMID, True, strCSVLine) Then

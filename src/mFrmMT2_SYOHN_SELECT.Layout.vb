@@ -74,8 +74,6 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
 
                         'タブインデックス
                         txt店舗.TabIndex = gudt項目Data(lngIndex).mintIndex
-                        ' mintTabStop is an Integer converted implicitly to Boolean: 0 turns the
-                        ' tab stop off, and any other value turns it on.
                         txt店舗.TabStop = gudt項目Data(lngIndex).mintTabStop
 
                         'ラベル及びテキストの表示
@@ -91,8 +89,6 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
                             txt店舗.Enabled = True
                             cbo店舗.Enabled = True
                             lbl店舗名.Enabled = True
-                            ' CStr(0) gives "0", so the enabled store box starts at zero rather
-                            ' than empty.
                             txt店舗.Text = CStr(0)
                         Else
                             'Lost関数にてスプレッド情報表示
@@ -368,9 +364,7 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
                         lbl登録日付.Left = gudt項目Data(lngIndex).mintPosX
                         txt登録日付F.Left = gudt項目Data(lngIndex).mintPosX + C_Left_FrTx
                         ' Here the "から" label and the To box are chained from the actual widths,
-                        ' not from offset constants. A From box at Left 100 and Width 80 puts the
-                        ' label at 180. A label Width of 20 then puts the To box at 200. Resizing
-                        ' the From box moves both.
+                        ' not from offset constants.
                         lbl登録日付から.Left = txt登録日付F.Left + txt登録日付F.Width
                         txt登録日付T.Left = lbl登録日付から.Left + lbl登録日付から.Width
                         lbl登録日付.Top = gudt項目Data(lngIndex).mintPosY
@@ -553,8 +547,6 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
 
                         'ラベル及びテキストの使用可否を初期化
                         txt商品番号.Text = CStr(gudt項目Data(lngIndex).mlngInitFrom)
-                        ' Trim is called on mstrNoteContents, so a Nothing value raises a
-                        ' NullReferenceException.
                         lbl商品番号Memo.Text = gudt項目Data(lngIndex).mstrNoteContents.Trim()
                         'MaxByteセット(桁数分）
                         txt商品番号.NnsMaxByte = gudt項目Data(lngIndex).mintNnsMaxByte
@@ -709,8 +701,6 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
 
                         'ラベル及びテキストの使用可否を初期化
                         lblSiire.Text = mstrSiire
-                        ' The "#0" format shows at least one digit: 0 shows as "0" and 123 as
-                        ' "123".
                         txtSiire_CD.Text = Format(mintSiire_CD, "#0")
                         lblSiire_NM.Text = mstrSiire_NM
                         lblSiire.Visible = True
@@ -780,17 +770,14 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
             End If
         Next
 
-        ' The start line is added back as a bottom margin equal to the top margin. Items spanning
-        ' Top 10 to a bottom of 90 give 90 + 10 = 100, and pnlHead becomes 102 high.
+        ' The start line is added back as a bottom margin equal to the top margin.
         intEndLine = intEndLine + intStartLine '項目領域全体の高さに補正
 
         'ヘッダの高さに合わせてスプレッドを配置
         pnlHead.Height = intEndLine + 2
         dgvBody.Top = pnlHead.Top + pnlHead.Height + 5
         ' The grid fills the space between the header and lblMemo1, with 5 pixels of gap on each
-        ' side. With pnlHead at Top 0 and Height 102, the grid Top is 107. With lblMemo1.Top at
-        ' 600, the grid Height is 600 - 107 - 5 = 488. This assumes lblMemo1 sits below the
-        ' header.
+        ' side. This assumes lblMemo1 sits below the header.
         dgvBody.Height = lblMemo1.Top - dgvBody.Top - 5 'スプレッドの高さ調整
 
     End Sub

@@ -454,8 +454,8 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
             Me.mDBTable = gobjSYOHN.mDBTable
             Me.dgvBody.Visible = False
             decRecord = Me.mDBTable.Rows.Count
-            ' This is the number of rows that fit without scrolling, for example (400 - 25) / 25 =
-            ' 15. When there are more rows, the price columns narrow from 65 to 60.
+            ' This is the number of rows that fit without scrolling. When there are more rows, the
+            ' price columns narrow from 65 to 60.
             intDgvData = (Me.dgvBody.Height - Me.dgvBody.ColumnHeadersHeight) / Me.dgvBody.RowTemplate.Height
 
             If decRecord <= intDgvData Then

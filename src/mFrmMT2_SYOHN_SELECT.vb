@@ -205,7 +205,7 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
         CType(sender, TextBox).SelectAll()
 
         ' Tag must hold an integer that indexes gudt項目Data, matching the C_ item constants
-        ' (C_店舗 = 1 through C_仕入先 = 11). A non-numeric Tag makes CInt throw.
+        ' (C_店舗 = 1 through C_仕入先 = 11).
         Dim intTag As Integer = CInt(CType(sender, TextBox).Tag)
 
         Call subメモ設定(intTag)
@@ -219,8 +219,6 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
     End Sub
 
     Private Sub subメモ設定(ByVal intTag As Integer)
-        ' gudt項目Data must already be loaded and must cover every Tag value in use. Otherwise
-        ' this indexing throws.
         Me.lblMemo1.Text = gudt項目Data(intTag).mstrMemo1
     End Sub
 
@@ -342,9 +340,7 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
         intSaveClassWidth = cboSender.Width
 
         ' Widen the combo leftward over the code text box while keeping its right edge fixed,
-        ' so long class names fit. For example, with the text box at Left 120 and the combo at
-        ' Left 212 and Width 20, the new bounds are Left 120 and Width (212 - 120) + 20 = 112,
-        ' so the right edge stays at 232.
+        ' so long class names fit.
         cboSender.SetBounds(Me.txtクラスF.Left, cboSender.Top, (intSaveClassLeft - Me.txtクラスF.Left) + cboSender.Size.Width, cboSender.Height)
         ' This shows at most 10 rows in the open list before it scrolls.
         cboSender.MaxDropDownItems = 10
@@ -375,8 +371,6 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
         If cboSender.DroppedDown Then cboSender.SetBounds(intSaveClassLeft, cboSender.Top, intSaveClassWidth, cboSender.Height)
         cboSender.Refresh()
 
-        ' The "####0" format drops leading zeros but keeps a single digit for zero: 7 becomes
-        ' "7" and 0 becomes "0".
         Me.txtクラスF.Text = Format(CLng(drSelRow.Item("CD")), "####0")
         Me.lblクラス名F.Text = drSelRow.Item("NM").ToString
 
@@ -541,7 +535,6 @@ Partial Public Class mFrmMT2_SYOHN_SELECT
         intSaveMakerLeft = cboSender.Left
         intSaveMakerWidth = cboSender.Width
 
-        ' cboSender.Width is the same value as the Size.Width used by the F combo.
         cboSender.SetBounds(Me.txtメーカーT.Left, cboSender.Top, (intSaveMakerLeft - Me.txtメーカーT.Left) + cboSender.Width, cboSender.Height)
         cboSender.MaxDropDownItems = 10
     End Sub
